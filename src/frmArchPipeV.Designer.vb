@@ -1,0 +1,391 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmArchPipeV
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmArchPipeV))
+        Me.Label1 = New System.Windows.Forms.Label
+        Me.rbtnHalf = New System.Windows.Forms.RadioButton
+        Me.rbtnThreeFourths = New System.Windows.Forms.RadioButton
+        Me.rbtnFull = New System.Windows.Forms.RadioButton
+        Me.txtbxn = New System.Windows.Forms.TextBox
+        Me.txtbxS = New System.Windows.Forms.TextBox
+        Me.txtbxD = New System.Windows.Forms.TextBox
+        Me.lblOutput = New System.Windows.Forms.Label
+        Me.Label7 = New System.Windows.Forms.Label
+        Me.btnCalculate = New System.Windows.Forms.Button
+        Me.Label6 = New System.Windows.Forms.Label
+        Me.Label5 = New System.Windows.Forms.Label
+        Me.Label4 = New System.Windows.Forms.Label
+        Me.Label2 = New System.Windows.Forms.Label
+        Me.txtbxB = New System.Windows.Forms.TextBox
+        Me.Label3 = New System.Windows.Forms.Label
+        Me.txtbxTitle = New System.Windows.Forms.TextBox
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem
+        Me.ReferenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.ConversionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.CalculatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.TablesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem
+        Me.PrintForm1 = New Microsoft.VisualBasic.PowerPacks.Printing.PrintForm(Me.components)
+        Me.dlgOpen = New System.Windows.Forms.OpenFileDialog
+        Me.dlgSave = New System.Windows.Forms.SaveFileDialog
+        Me.btnClear = New System.Windows.Forms.Button
+        Me.PictureBox3 = New System.Windows.Forms.PictureBox
+        Me.cbxMetric = New System.Windows.Forms.CheckBox
+        Me.MenuStrip1.SuspendLayout()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).BeginInit()
+        Me.SuspendLayout()
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(384, 342)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(55, 13)
+        Me.Label1.TabIndex = 53
+        Me.Label1.Text = "fps or mps"
+        '
+        'rbtnHalf
+        '
+        Me.rbtnHalf.AutoSize = True
+        Me.rbtnHalf.Location = New System.Drawing.Point(274, 97)
+        Me.rbtnHalf.Name = "rbtnHalf"
+        Me.rbtnHalf.Size = New System.Drawing.Size(100, 17)
+        Me.rbtnHalf.TabIndex = 52
+        Me.rbtnHalf.TabStop = True
+        Me.rbtnHalf.Text = "Flowing 1/2 Full"
+        Me.rbtnHalf.UseVisualStyleBackColor = True
+        '
+        'rbtnThreeFourths
+        '
+        Me.rbtnThreeFourths.AutoSize = True
+        Me.rbtnThreeFourths.Location = New System.Drawing.Point(144, 97)
+        Me.rbtnThreeFourths.Name = "rbtnThreeFourths"
+        Me.rbtnThreeFourths.Size = New System.Drawing.Size(100, 17)
+        Me.rbtnThreeFourths.TabIndex = 51
+        Me.rbtnThreeFourths.TabStop = True
+        Me.rbtnThreeFourths.Text = "Flowing 3/4 Full"
+        Me.rbtnThreeFourths.UseVisualStyleBackColor = True
+        '
+        'rbtnFull
+        '
+        Me.rbtnFull.AutoSize = True
+        Me.rbtnFull.Location = New System.Drawing.Point(30, 97)
+        Me.rbtnFull.Name = "rbtnFull"
+        Me.rbtnFull.Size = New System.Drawing.Size(80, 17)
+        Me.rbtnFull.TabIndex = 50
+        Me.rbtnFull.TabStop = True
+        Me.rbtnFull.Text = "Flowing Full"
+        Me.rbtnFull.UseVisualStyleBackColor = True
+        '
+        'txtbxn
+        '
+        Me.txtbxn.Location = New System.Drawing.Point(274, 243)
+        Me.txtbxn.Name = "txtbxn"
+        Me.txtbxn.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxn.TabIndex = 49
+        Me.txtbxn.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtbxS
+        '
+        Me.txtbxS.Location = New System.Drawing.Point(274, 203)
+        Me.txtbxS.Name = "txtbxS"
+        Me.txtbxS.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxS.TabIndex = 48
+        Me.txtbxS.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtbxD
+        '
+        Me.txtbxD.Location = New System.Drawing.Point(274, 129)
+        Me.txtbxD.Name = "txtbxD"
+        Me.txtbxD.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxD.TabIndex = 47
+        Me.txtbxD.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'lblOutput
+        '
+        Me.lblOutput.BackColor = System.Drawing.SystemColors.Window
+        Me.lblOutput.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblOutput.Location = New System.Drawing.Point(274, 335)
+        Me.lblOutput.Name = "lblOutput"
+        Me.lblOutput.Size = New System.Drawing.Size(100, 20)
+        Me.lblOutput.TabIndex = 46
+        Me.lblOutput.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(30, 342)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(169, 13)
+        Me.Label7.TabIndex = 45
+        Me.Label7.Text = "V   = (1.486/n)*(R^2/3)*(S^1/2) = "
+        '
+        'btnCalculate
+        '
+        Me.btnCalculate.Location = New System.Drawing.Point(30, 293)
+        Me.btnCalculate.Name = "btnCalculate"
+        Me.btnCalculate.Size = New System.Drawing.Size(75, 23)
+        Me.btnCalculate.TabIndex = 44
+        Me.btnCalculate.Text = "Calculate"
+        Me.btnCalculate.UseVisualStyleBackColor = True
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(30, 250)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(180, 13)
+        Me.Label6.TabIndex = 43
+        Me.Label6.Text = "Manning's Roughness Coefficient (n)"
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(30, 210)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(112, 13)
+        Me.Label5.TabIndex = 42
+        Me.Label5.Text = "Slope (S - ft/ft or m/m)"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(30, 136)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(182, 13)
+        Me.Label4.TabIndex = 41
+        Me.Label4.Text = "Heighth or Rise of Arch (D - in or mm)"
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(30, 171)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(176, 13)
+        Me.Label2.TabIndex = 55
+        Me.Label2.Text = "Span or Width of Arch (B - in or mm)"
+        '
+        'txtbxB
+        '
+        Me.txtbxB.Location = New System.Drawing.Point(274, 164)
+        Me.txtbxB.Name = "txtbxB"
+        Me.txtbxB.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxB.TabIndex = 56
+        Me.txtbxB.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(30, 38)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(85, 13)
+        Me.Label3.TabIndex = 78
+        Me.Label3.Text = "Calculation Title:"
+        '
+        'txtbxTitle
+        '
+        Me.txtbxTitle.Location = New System.Drawing.Point(134, 31)
+        Me.txtbxTitle.Name = "txtbxTitle"
+        Me.txtbxTitle.Size = New System.Drawing.Size(240, 20)
+        Me.txtbxTitle.TabIndex = 77
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ReferenceToolStripMenuItem, Me.ConversionsToolStripMenuItem, Me.CalculatorToolStripMenuItem, Me.TablesToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(734, 24)
+        Me.MenuStrip1.TabIndex = 79
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem1.Text = "Open"
+        '
+        'ToolStripMenuItem2
+        '
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem2.Text = "Close"
+        '
+        'ToolStripMenuItem3
+        '
+        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem3.Text = "Save"
+        '
+        'ToolStripMenuItem4
+        '
+        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem4.Text = "Print"
+        '
+        'ReferenceToolStripMenuItem
+        '
+        Me.ReferenceToolStripMenuItem.Name = "ReferenceToolStripMenuItem"
+        Me.ReferenceToolStripMenuItem.Size = New System.Drawing.Size(76, 20)
+        Me.ReferenceToolStripMenuItem.Text = "References"
+        '
+        'ConversionsToolStripMenuItem
+        '
+        Me.ConversionsToolStripMenuItem.Name = "ConversionsToolStripMenuItem"
+        Me.ConversionsToolStripMenuItem.Size = New System.Drawing.Size(84, 20)
+        Me.ConversionsToolStripMenuItem.Text = "Conversions"
+        '
+        'CalculatorToolStripMenuItem
+        '
+        Me.CalculatorToolStripMenuItem.Name = "CalculatorToolStripMenuItem"
+        Me.CalculatorToolStripMenuItem.Size = New System.Drawing.Size(73, 20)
+        Me.CalculatorToolStripMenuItem.Text = "Calculator"
+        '
+        'TablesToolStripMenuItem
+        '
+        Me.TablesToolStripMenuItem.Name = "TablesToolStripMenuItem"
+        Me.TablesToolStripMenuItem.Size = New System.Drawing.Size(53, 20)
+        Me.TablesToolStripMenuItem.Text = "Tables"
+        '
+        'PrintForm1
+        '
+        Me.PrintForm1.Form = Me
+        Me.PrintForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
+        Me.PrintForm1.PrinterSettings = CType(resources.GetObject("PrintForm1.PrinterSettings"), System.Drawing.Printing.PrinterSettings)
+        Me.PrintForm1.PrintFileName = Nothing
+        '
+        'btnClear
+        '
+        Me.btnClear.Location = New System.Drawing.Point(299, 293)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(75, 23)
+        Me.btnClear.TabIndex = 80
+        Me.btnClear.Text = "Clear"
+        Me.btnClear.UseVisualStyleBackColor = True
+        '
+        'PictureBox3
+        '
+        Me.PictureBox3.BackgroundImageLayout = System.Windows.Forms.ImageLayout.None
+        Me.PictureBox3.Image = Global.EvleLin.My.Resources.Resources.Arch_Pipe7
+        Me.PictureBox3.InitialImage = Nothing
+        Me.PictureBox3.Location = New System.Drawing.Point(407, 31)
+        Me.PictureBox3.Name = "PictureBox3"
+        Me.PictureBox3.Size = New System.Drawing.Size(306, 220)
+        Me.PictureBox3.SizeMode = System.Windows.Forms.PictureBoxSizeMode.AutoSize
+        Me.PictureBox3.TabIndex = 291
+        Me.PictureBox3.TabStop = False
+        '
+        'cbxMetric
+        '
+        Me.cbxMetric.AutoSize = True
+        Me.cbxMetric.Location = New System.Drawing.Point(30, 64)
+        Me.cbxMetric.Name = "cbxMetric"
+        Me.cbxMetric.Size = New System.Drawing.Size(82, 17)
+        Me.cbxMetric.TabIndex = 338
+        Me.cbxMetric.Text = "Metric Units"
+        Me.cbxMetric.UseVisualStyleBackColor = True
+        '
+        'frmArchPipeV
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(734, 364)
+        Me.Controls.Add(Me.cbxMetric)
+        Me.Controls.Add(Me.PictureBox3)
+        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.txtbxTitle)
+        Me.Controls.Add(Me.txtbxB)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.rbtnHalf)
+        Me.Controls.Add(Me.rbtnThreeFourths)
+        Me.Controls.Add(Me.rbtnFull)
+        Me.Controls.Add(Me.txtbxn)
+        Me.Controls.Add(Me.txtbxS)
+        Me.Controls.Add(Me.txtbxD)
+        Me.Controls.Add(Me.lblOutput)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.btnCalculate)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmArchPipeV"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "ZALVITOR - Gravity Sewer Design - Calculate Velocity (V) - (Arch Pipe)"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        CType(Me.PictureBox3, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents rbtnHalf As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtnThreeFourths As System.Windows.Forms.RadioButton
+    Friend WithEvents rbtnFull As System.Windows.Forms.RadioButton
+    Friend WithEvents txtbxn As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxS As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxD As System.Windows.Forms.TextBox
+    Friend WithEvents lblOutput As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents btnCalculate As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtbxB As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtbxTitle As System.Windows.Forms.TextBox
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ReferenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConversionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TablesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents PictureBox3 As System.Windows.Forms.PictureBox
+    Friend WithEvents cbxMetric As System.Windows.Forms.CheckBox
+End Class

@@ -1,0 +1,6 @@
+''' <summary>
+''' Unlike frmChannelSections, Cancel here means Half Circle and Abort means Parabola.
+''' </summary>
+Public Class frmChannelSectionsd
+
+End Class

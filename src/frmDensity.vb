@@ -1,0 +1,234 @@
+Public Class frmDensity
+
+    Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
+
+    End Sub
+    Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
+
+    End Sub
+
+    ''' <summary>
+    ''' Runs on every TextChanged. Only edits to txtInput refresh the output and unit labels.
+    ''' Picking another unit in either list changes nothing shown until the text changes again.
+    ''' </summary>
+    Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
+        Dim strinput As String = txtInput.Text
+        Dim Input As Double
+        Dim blnInputCheck As Boolean
+
+        ' TryParse follows the current culture's number format. On failure, Input is 0 and no
+        ' branch below runs, so lblOutput keeps the last result while the unit labels still take
+        ' the current selection.
+        blnInputCheck = Double.TryParse(strinput, Input)
+
+        ' With no item selected, ListBox.Text is empty, so the label goes blank and no branch
+        ' below can match.
+        lblInputunit.Text = lstConvertFrm.Text
+        lblOutputunit.Text = lstConvertto.Text
+
+        ' Every branch compares the list text with literal strings. These must stay identical to
+        ' the Items set in the designer, or that pair silently produces no output. Each If tests a
+        ' different from/to pair, so at most one runs per call. That is why overwriting Input in
+        ' place does not compound.
+        If blnInputCheck = True Then
+
+            'Convert grams per cubic centimeter
+
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 1
+                ' ToString applies no rounding, so results show full Double precision in the
+                ' current culture's format.
+                lblOutput.Text = Input.ToString()
+            End If
+
+
+            ' The Kilograms per Cubic Meter factors are these Grams per Cubic Centimeter factors
+            ' divided by 1000. For example, 133.5265 becomes 0.1335265 below.
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 1000
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Ounces per Gallon" Then
+                Input = Input * 133.5265
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                Input = Input * 62.42796
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                ' 62.42796 pounds per cubic foot / 1728 cubic inches per cubic foot = 0.03612729.
+                Input = Input * 0.03612729
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 1.441769
+                lblOutput.Text = Input.ToString()
+            End If
+
+
+            'Convert Kilograms per cubic meter
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 0.001
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 1.0
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Ounces per Gallon" Then
+                Input = Input * 0.1335265
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                Input = Input * 0.6242796
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                Input = Input * 0.00003612729
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 0.001441769
+                lblOutput.Text = Input.ToString()
+            End If
+
+            'Convert ounces per gallon
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 0.007489152
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 7.489152
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Ounces per Gallon" Then
+                Input = Input * 1.0
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                Input = Input * 0.4675325
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                Input = Input * 0.0002705628
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 0.01079762
+                lblOutput.Text = Input.ToString()
+            End If
+
+            'Convert Pounds per Cubic Foot
+
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 0.01601846
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 16.01846
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Ounces per Gallon" Then
+                ' 3696 / 1728 = 2.138889, the ratio of the two per-cubic-inch factors below.
+                Input = Input * 2.138889
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                Input = Input * 1.0
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                ' 1 / 1728 = 0.0005787037, since a cubic foot is 12 x 12 x 12 cubic inches.
+                Input = Input * 0.0005787037
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 0.02309492
+                lblOutput.Text = Input.ToString()
+            End If
+
+
+            'Convert Pounds per Cubic Inch
+
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 27.6799
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 27679.9
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Ounces per Gallon" Then
+                ' 231 cubic inches per gallon x 16 ounces per pound = 3696.
+                Input = Input * 3696
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                ' 12 x 12 x 12 = 1728 cubic inches per cubic foot.
+                Input = Input * 1728
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                Input = Input * 1
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 39.90802
+                lblOutput.Text = Input.ToString()
+            End If
+
+            'Convert Tons per Cubic Yard
+
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
+                Input = Input * 0.6935925
+                lblOutput.Text = Input.ToString()
+            End If
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
+                Input = Input * 693.5925
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Ounces per Gallon" Then
+                Input = Input * 92.61296
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Pounds per Cubic Foot" Then
+                Input = Input * 43.29957
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Pounds per Cubic Inch" Then
+                Input = Input * 0.02505762
+                lblOutput.Text = Input.ToString()
+            End If
+
+            If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Tons per Cubic Yard" Then
+                Input = Input * 1
+                lblOutput.Text = Input.ToString()
+            End If
+        End If
+
+    End Sub
+
+End Class

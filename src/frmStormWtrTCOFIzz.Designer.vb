@@ -1,0 +1,396 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmStormWtrTCOFIzz
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmStormWtrTCOFIzz))
+        Me.Label2 = New System.Windows.Forms.Label()
+        Me.txtbxTitle = New System.Windows.Forms.TextBox()
+        Me.txtbxI = New System.Windows.Forms.TextBox()
+        Me.txtbxC = New System.Windows.Forms.TextBox()
+        Me.lblOutputb = New System.Windows.Forms.Label()
+        Me.Label7 = New System.Windows.Forms.Label()
+        Me.btnCalculate = New System.Windows.Forms.Button()
+        Me.Label5 = New System.Windows.Forms.Label()
+        Me.Label4 = New System.Windows.Forms.Label()
+        Me.txtbxLo = New System.Windows.Forms.TextBox()
+        Me.Label3 = New System.Windows.Forms.Label()
+        Me.txtbxCr = New System.Windows.Forms.TextBox()
+        Me.Label6 = New System.Windows.Forms.Label()
+        Me.txtbxS = New System.Windows.Forms.TextBox()
+        Me.Label8 = New System.Windows.Forms.Label()
+        Me.Label9 = New System.Windows.Forms.Label()
+        Me.lblOutputTc = New System.Windows.Forms.Label()
+        Me.Label11 = New System.Windows.Forms.Label()
+        Me.MenuStrip1 = New System.Windows.Forms.MenuStrip()
+        Me.FileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem2 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem3 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ToolStripMenuItem4 = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ReferenceToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.ConversionsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.CalculatorToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.TablesToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.PrintForm1 = New Microsoft.VisualBasic.PowerPacks.Printing.PrintForm(Me.components)
+        Me.dlgOpen = New System.Windows.Forms.OpenFileDialog()
+        Me.dlgSave = New System.Windows.Forms.SaveFileDialog()
+        Me.btnClear = New System.Windows.Forms.Button()
+        Me.Label1 = New System.Windows.Forms.Label()
+        Me.cbxMetric = New System.Windows.Forms.CheckBox()
+        Me.MenuStrip1.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'Label2
+        '
+        Me.Label2.AutoSize = True
+        Me.Label2.Location = New System.Drawing.Point(21, 37)
+        Me.Label2.Name = "Label2"
+        Me.Label2.Size = New System.Drawing.Size(85, 13)
+        Me.Label2.TabIndex = 110
+        Me.Label2.Text = "Calculation Title:"
+        '
+        'txtbxTitle
+        '
+        Me.txtbxTitle.Location = New System.Drawing.Point(151, 30)
+        Me.txtbxTitle.Name = "txtbxTitle"
+        Me.txtbxTitle.Size = New System.Drawing.Size(240, 20)
+        Me.txtbxTitle.TabIndex = 109
+        '
+        'txtbxI
+        '
+        Me.txtbxI.Location = New System.Drawing.Point(291, 111)
+        Me.txtbxI.Name = "txtbxI"
+        Me.txtbxI.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxI.TabIndex = 106
+        Me.txtbxI.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'txtbxC
+        '
+        Me.txtbxC.Location = New System.Drawing.Point(291, 86)
+        Me.txtbxC.Name = "txtbxC"
+        Me.txtbxC.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxC.TabIndex = 105
+        Me.txtbxC.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'lblOutputb
+        '
+        Me.lblOutputb.BackColor = System.Drawing.SystemColors.Window
+        Me.lblOutputb.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblOutputb.Location = New System.Drawing.Point(291, 287)
+        Me.lblOutputb.Name = "lblOutputb"
+        Me.lblOutputb.Size = New System.Drawing.Size(100, 20)
+        Me.lblOutputb.TabIndex = 104
+        Me.lblOutputb.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        '
+        'Label7
+        '
+        Me.Label7.AutoSize = True
+        Me.Label7.Location = New System.Drawing.Point(21, 294)
+        Me.Label7.Name = "Label7"
+        Me.Label7.Size = New System.Drawing.Size(130, 13)
+        Me.Label7.TabIndex = 103
+        Me.Label7.Text = "b = (0.0007I +Cr)/S^1/3 ="
+        '
+        'btnCalculate
+        '
+        Me.btnCalculate.Location = New System.Drawing.Point(21, 239)
+        Me.btnCalculate.Name = "btnCalculate"
+        Me.btnCalculate.Size = New System.Drawing.Size(75, 23)
+        Me.btnCalculate.TabIndex = 102
+        Me.btnCalculate.Text = "Calculate"
+        Me.btnCalculate.UseVisualStyleBackColor = True
+        '
+        'Label5
+        '
+        Me.Label5.AutoSize = True
+        Me.Label5.Location = New System.Drawing.Point(21, 118)
+        Me.Label5.Name = "Label5"
+        Me.Label5.Size = New System.Drawing.Size(172, 13)
+        Me.Label5.TabIndex = 101
+        Me.Label5.Tag = ""
+        Me.Label5.Text = "Rainfall Intensity (I - in/hr or mm/hr)"
+        '
+        'Label4
+        '
+        Me.Label4.AutoSize = True
+        Me.Label4.Location = New System.Drawing.Point(21, 93)
+        Me.Label4.Name = "Label4"
+        Me.Label4.Size = New System.Drawing.Size(189, 13)
+        Me.Label4.TabIndex = 100
+        Me.Label4.Text = "Rational Method Runoff Coefficient (C)"
+        '
+        'txtbxLo
+        '
+        Me.txtbxLo.Location = New System.Drawing.Point(291, 136)
+        Me.txtbxLo.Name = "txtbxLo"
+        Me.txtbxLo.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxLo.TabIndex = 112
+        Me.txtbxLo.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label3
+        '
+        Me.Label3.AutoSize = True
+        Me.Label3.Location = New System.Drawing.Point(21, 143)
+        Me.Label3.Name = "Label3"
+        Me.Label3.Size = New System.Drawing.Size(185, 13)
+        Me.Label3.TabIndex = 111
+        Me.Label3.Tag = ""
+        Me.Label3.Text = "Length of Overland Flow (Lo - ft or  m)"
+        '
+        'txtbxCr
+        '
+        Me.txtbxCr.Location = New System.Drawing.Point(291, 163)
+        Me.txtbxCr.Name = "txtbxCr"
+        Me.txtbxCr.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxCr.TabIndex = 114
+        Me.txtbxCr.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label6
+        '
+        Me.Label6.AutoSize = True
+        Me.Label6.Location = New System.Drawing.Point(21, 170)
+        Me.Label6.Name = "Label6"
+        Me.Label6.Size = New System.Drawing.Size(135, 13)
+        Me.Label6.TabIndex = 113
+        Me.Label6.Tag = ""
+        Me.Label6.Text = "Retardance Coefficient (Cr)"
+        '
+        'txtbxS
+        '
+        Me.txtbxS.Location = New System.Drawing.Point(291, 188)
+        Me.txtbxS.Name = "txtbxS"
+        Me.txtbxS.Size = New System.Drawing.Size(100, 20)
+        Me.txtbxS.TabIndex = 116
+        Me.txtbxS.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        '
+        'Label8
+        '
+        Me.Label8.AutoSize = True
+        Me.Label8.Location = New System.Drawing.Point(21, 195)
+        Me.Label8.Name = "Label8"
+        Me.Label8.Size = New System.Drawing.Size(238, 13)
+        Me.Label8.TabIndex = 115
+        Me.Label8.Tag = ""
+        Me.Label8.Text = "Average Slope of Drainage Area (S - ft/ft or m/m)"
+        '
+        'Label9
+        '
+        Me.Label9.AutoSize = True
+        Me.Label9.Location = New System.Drawing.Point(398, 320)
+        Me.Label9.Name = "Label9"
+        Me.Label9.Size = New System.Drawing.Size(23, 13)
+        Me.Label9.TabIndex = 119
+        Me.Label9.Text = "min"
+        '
+        'lblOutputTc
+        '
+        Me.lblOutputTc.BackColor = System.Drawing.SystemColors.Window
+        Me.lblOutputTc.BorderStyle = System.Windows.Forms.BorderStyle.Fixed3D
+        Me.lblOutputTc.Location = New System.Drawing.Point(291, 313)
+        Me.lblOutputTc.Name = "lblOutputTc"
+        Me.lblOutputTc.Size = New System.Drawing.Size(100, 20)
+        Me.lblOutputTc.TabIndex = 118
+        Me.lblOutputTc.TextAlign = System.Drawing.ContentAlignment.BottomRight
+        '
+        'Label11
+        '
+        Me.Label11.AutoSize = True
+        Me.Label11.Location = New System.Drawing.Point(21, 320)
+        Me.Label11.Name = "Label11"
+        Me.Label11.Size = New System.Drawing.Size(260, 13)
+        Me.Label11.TabIndex = 117
+        Me.Label11.Text = "Time of Concentration (Tc)  = (41bLo^1/3)/(CI^2/3) ="
+        '
+        'MenuStrip1
+        '
+        Me.MenuStrip1.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.FileToolStripMenuItem, Me.ReferenceToolStripMenuItem, Me.ConversionsToolStripMenuItem, Me.CalculatorToolStripMenuItem, Me.TablesToolStripMenuItem})
+        Me.MenuStrip1.Location = New System.Drawing.Point(0, 0)
+        Me.MenuStrip1.Name = "MenuStrip1"
+        Me.MenuStrip1.Size = New System.Drawing.Size(434, 24)
+        Me.MenuStrip1.TabIndex = 120
+        Me.MenuStrip1.Text = "MenuStrip1"
+        '
+        'FileToolStripMenuItem
+        '
+        Me.FileToolStripMenuItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ToolStripMenuItem1, Me.ToolStripMenuItem2, Me.ToolStripMenuItem3, Me.ToolStripMenuItem4})
+        Me.FileToolStripMenuItem.Name = "FileToolStripMenuItem"
+        Me.FileToolStripMenuItem.Size = New System.Drawing.Size(37, 20)
+        Me.FileToolStripMenuItem.Text = "File"
+        '
+        'ToolStripMenuItem1
+        '
+        Me.ToolStripMenuItem1.Name = "ToolStripMenuItem1"
+        Me.ToolStripMenuItem1.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem1.Text = "Open"
+        '
+        'ToolStripMenuItem2
+        '
+        Me.ToolStripMenuItem2.Name = "ToolStripMenuItem2"
+        Me.ToolStripMenuItem2.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem2.Text = "Close"
+        '
+        'ToolStripMenuItem3
+        '
+        Me.ToolStripMenuItem3.Name = "ToolStripMenuItem3"
+        Me.ToolStripMenuItem3.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem3.Text = "Save"
+        '
+        'ToolStripMenuItem4
+        '
+        Me.ToolStripMenuItem4.Name = "ToolStripMenuItem4"
+        Me.ToolStripMenuItem4.Size = New System.Drawing.Size(103, 22)
+        Me.ToolStripMenuItem4.Text = "Print"
+        '
+        'ReferenceToolStripMenuItem
+        '
+        Me.ReferenceToolStripMenuItem.Name = "ReferenceToolStripMenuItem"
+        Me.ReferenceToolStripMenuItem.Size = New System.Drawing.Size(76, 20)
+        Me.ReferenceToolStripMenuItem.Text = "References"
+        '
+        'ConversionsToolStripMenuItem
+        '
+        Me.ConversionsToolStripMenuItem.Name = "ConversionsToolStripMenuItem"
+        Me.ConversionsToolStripMenuItem.Size = New System.Drawing.Size(84, 20)
+        Me.ConversionsToolStripMenuItem.Text = "Conversions"
+        '
+        'CalculatorToolStripMenuItem
+        '
+        Me.CalculatorToolStripMenuItem.Name = "CalculatorToolStripMenuItem"
+        Me.CalculatorToolStripMenuItem.Size = New System.Drawing.Size(73, 20)
+        Me.CalculatorToolStripMenuItem.Text = "Calculator"
+        '
+        'TablesToolStripMenuItem
+        '
+        Me.TablesToolStripMenuItem.Name = "TablesToolStripMenuItem"
+        Me.TablesToolStripMenuItem.Size = New System.Drawing.Size(53, 20)
+        Me.TablesToolStripMenuItem.Text = "Tables"
+        '
+        'PrintForm1
+        '
+        Me.PrintForm1.Form = Me
+        Me.PrintForm1.PrintAction = System.Drawing.Printing.PrintAction.PrintToPrinter
+        Me.PrintForm1.PrinterSettings = CType(resources.GetObject("PrintForm1.PrinterSettings"), System.Drawing.Printing.PrinterSettings)
+        Me.PrintForm1.PrintFileName = Nothing
+        '
+        'btnClear
+        '
+        Me.btnClear.Location = New System.Drawing.Point(316, 239)
+        Me.btnClear.Name = "btnClear"
+        Me.btnClear.Size = New System.Drawing.Size(75, 23)
+        Me.btnClear.TabIndex = 348
+        Me.btnClear.Text = "Clear"
+        Me.btnClear.UseVisualStyleBackColor = True
+        '
+        'Label1
+        '
+        Me.Label1.AutoSize = True
+        Me.Label1.Location = New System.Drawing.Point(21, 344)
+        Me.Label1.Name = "Label1"
+        Me.Label1.Size = New System.Drawing.Size(361, 13)
+        Me.Label1.TabIndex = 349
+        Me.Label1.Text = "Note:  Metric units are converted to English units to perform the calculation."
+        '
+        'cbxMetric
+        '
+        Me.cbxMetric.AutoSize = True
+        Me.cbxMetric.Location = New System.Drawing.Point(24, 63)
+        Me.cbxMetric.Name = "cbxMetric"
+        Me.cbxMetric.Size = New System.Drawing.Size(82, 17)
+        Me.cbxMetric.TabIndex = 373
+        Me.cbxMetric.Text = "Metric Units"
+        Me.cbxMetric.UseVisualStyleBackColor = True
+        '
+        'frmStormWtrTCOFIzz
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(434, 364)
+        Me.Controls.Add(Me.cbxMetric)
+        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.btnClear)
+        Me.Controls.Add(Me.Label9)
+        Me.Controls.Add(Me.lblOutputTc)
+        Me.Controls.Add(Me.Label11)
+        Me.Controls.Add(Me.txtbxS)
+        Me.Controls.Add(Me.Label8)
+        Me.Controls.Add(Me.txtbxCr)
+        Me.Controls.Add(Me.Label6)
+        Me.Controls.Add(Me.txtbxLo)
+        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.txtbxTitle)
+        Me.Controls.Add(Me.txtbxI)
+        Me.Controls.Add(Me.txtbxC)
+        Me.Controls.Add(Me.lblOutputb)
+        Me.Controls.Add(Me.Label7)
+        Me.Controls.Add(Me.btnCalculate)
+        Me.Controls.Add(Me.Label5)
+        Me.Controls.Add(Me.Label4)
+        Me.Controls.Add(Me.MenuStrip1)
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MainMenuStrip = Me.MenuStrip1
+        Me.Name = "frmStormWtrTCOFIzz"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Time of Concentration - Overland Flow - Izzard Formula"
+        Me.MenuStrip1.ResumeLayout(False)
+        Me.MenuStrip1.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents txtbxTitle As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxI As System.Windows.Forms.TextBox
+    Friend WithEvents txtbxC As System.Windows.Forms.TextBox
+    Friend WithEvents lblOutputb As System.Windows.Forms.Label
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents btnCalculate As System.Windows.Forms.Button
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtbxLo As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtbxCr As System.Windows.Forms.TextBox
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents txtbxS As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents lblOutputTc As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents MenuStrip1 As System.Windows.Forms.MenuStrip
+    Friend WithEvents FileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripMenuItem4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents PrintForm1 As Microsoft.VisualBasic.PowerPacks.Printing.PrintForm
+    Friend WithEvents dlgOpen As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents dlgSave As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ReferenceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ConversionsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents CalculatorToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents TablesToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents btnClear As System.Windows.Forms.Button
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cbxMetric As System.Windows.Forms.CheckBox
+End Class
