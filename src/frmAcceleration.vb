@@ -102,7 +102,7 @@ Public Class frmAcceleration
             If lstConvertFrm.Text = "Feet per Square Second" And lstConvertto.Text = "Free Fall (g)" Then
                 ' Rounded from 1 / 32.17405. Each direction is rounded separately, so converting
                 ' there and back need not return the exact input.
-                dblOut = dblOut * 0.0310895
+                dblOut = dblOut * 0.031081
                 lblOutput.Text = dblOut.ToString
             End If
             If lstConvertFrm.Text = "Feet per Square Second" And lstConvertto.Text = "Inches per Square Second" Then

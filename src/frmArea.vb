@@ -63,7 +63,7 @@ Public Class frmArea
             End If
             If lstConvertFrm.Text = "Acres" And lstConvertto.Text = "Square Miles" Then
                 ' 1/640, because a square mile is 640 acres. For example, 320 acres gives 0.5.
-                Dim dblSqmiles As Double = input * 0.00015625
+                Dim dblSqmiles As Double = input * 0.0015625
                 lblOutput.Text = dblSqmiles.ToString
             End If
             If lstConvertFrm.Text = "Acres" And lstConvertto.Text = "Square Yards" Then

@@ -66,7 +66,7 @@ Public Class frmChanneldTrapezoid
             ' Q=100, w=10 and s1=s2=1 this gives 0.81*(10000/(32.2*1*17.78))^0.27 - 10/30, about
             ' 1.420 ft. Both slopes at 0 make the divisor zero, and Double gives Infinity rather
             ' than an error.
-            dblOutputd = (0.81 * (((dblQ ^ 2) / (32.2 * (1 / ((dblInputs1 + dblInputs2) / 2)) ^ 0.75 * dblw ^ 1.25)) ^ 0.27)) - (dblw / 30 * (1 / ((dblInputs1 + dblInputs2) / 2)))           'equation to solve for critical depth in trapezoid shaped channel using the FAA equation
+            dblOutputd = (0.81 * (((dblQ ^ 2) / (32.2 * (1 / ((dblInputs1 + dblInputs2) / 2)) ^ 0.75 * dblw ^ 1.25)) ^ 0.27)) - (dblw / (30 * (1 / ((dblInputs1 + dblInputs2) / 2))))           'equation to solve for critical depth in trapezoid shaped channel using the FAA equation
             If cbxMetric.Checked = True Then        'checking if the metric checkbox is checked, if it is then the following code is used
                 ' The result is in feet, so it is converted back to match the metric inputs.
                 dblOutputd = dblOutputd * 0.3048      'convert output that is in ft to m

@@ -74,7 +74,7 @@ Public Class frmCulvertOvalOC
             ' Metric inputs are converted to feet and cfs above, so 2.364 and 334.0 are
             ' English-unit constants. Example: Ke=0.5, n=0.012, L=100, B=D=1, Q=10 gives 3.546 +
             ' 4.8096 = 8.356 ft.
-            dblOutputH = ((2.364 * (1 + dblInputKe) / ((dblB * dblD) ^ 2)) + ((334.0# * dblInputn ^ 2 * dblL / (dblB * dblD) ^ 2 * dblD ^ (4 / 3)))) * (dblQ / 10) ^ 2
+            dblOutputH = ((2.364 * (1 + dblInputKe) / ((dblB * dblD) ^ 2)) + ((334.0# * dblInputn ^ 2 * dblL / ((dblB * dblD) ^ 2 * dblD ^ (4 / 3))))) * (dblQ / 10) ^ 2
             If cbxMetric.Checked Then
                 ' Converts the English result back to metres.
                 dblOutputH *= 0.3048

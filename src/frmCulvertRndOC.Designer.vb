@@ -191,7 +191,7 @@ Partial Class frmCulvertRndOC
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(300, 13)
         Me.Label21.TabIndex = 231
-        Me.Label21.Text = "H = ((2.5204(1+Ke)/D^4)+(4.6618n^2L)/D^(16/3))(Q/10)^2 = "
+        Me.Label21.Text = "H = ((2.5204(1+Ke)/D^4)+(466.18n^2L)/D^(16/3))(Q/10)^2 = "
         '
         'txtbxn
         '

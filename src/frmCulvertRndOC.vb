@@ -68,7 +68,7 @@ Public Class frmCulvertRndOC
         If blnInputKe And blnInputD And blnInputn And blnInputQ And blnInputL Then
 
             ' Example in English units: Ke 0.5, D 3, n 0.012, L 100 and Q 100 give (0.04667 +
-            ' 0.00019) x 100, about 4.687 ft of head.
+            ' 0.01915) x 100, about 6.583 ft of head.
             Dim dblCalcD As Double = dblInputD
             Dim dblCalcL As Double = dblInputL
             Dim dblCalcQ As Double = dblInputQ
@@ -82,7 +82,7 @@ Public Class frmCulvertRndOC
                 dblCalcQ = dblCalcQ * 35.314666213
             End If
             'Calculate head
-            dblOutputH = (2.5204 * (1 + dblInputKe) / (dblCalcD ^ 4) + (4.6618 * dblInputn ^ 2 * dblCalcL) / (dblCalcD ^ (16 / 3))) * (dblCalcQ / 10) ^ 2
+            dblOutputH = (2.5204 * (1 + dblInputKe) / (dblCalcD ^ 4) + (466.18 * dblInputn ^ 2 * dblCalcL) / (dblCalcD ^ (16 / 3))) * (dblCalcQ / 10) ^ 2
 
             If cbxMetric.Checked = True Then 'Convert to metric if appropriate
                 ' The formula gives head in feet, so 0.3048 m per ft returns it to metres.

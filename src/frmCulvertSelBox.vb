@@ -90,7 +90,7 @@ Public Class frmCulvertSelBox
 
             ' For example, W = 25 and S = 10 give 25 \ 10 = 2 with remainder 5. Since 5 / 10 is
             ' 0.5, N becomes 3 and QN becomes Q / 3.
-            dblOutputN = CLng(dblOutputW) \ CLng(dblInputS)                    'Number of box sections needed
+            dblOutputN = Int(dblOutputW / dblInputS)                    'Number of box sections needed
             dblOutputRnd = dblOutputW Mod dblInputS                                    'Modulus Returns the remainder after number is divided by divisor.
             If (dblOutputRnd / dblInputS) >= 0.5 Then dblOutputN = 1 + dblOutputN      'If the remainder is 0.5 of more of "S", add 1 to N. Number of barrels is always an integer, round up.
             lblOutputN.Text = dblOutputN.ToString                                      'Number of Rectangular Box Sections Needed

@@ -43,10 +43,9 @@ Public Class frmCulvertSelRnd
             lblOutputAR.Text = FormatNumber(dblOutputAR.ToString, 3)
             'Calculate Number of Barrels (N = 4AR/pi D^2) (Must be integer)
             dblOutputN = 4 * dblOutputAR / (3.1416 * (dblInputD ^ 2)) 'Use precise value of pie (3.14159265359) for more accurate answers (3.1416 provides same answer as DOT example)
-            ' CLng rounds each operand to the nearest whole number before the integer division, so
-            ' Nrem is close to, but not always equal to, the whole part of N. Example: AR = 10, D
-            ' = 2 gives 40 \ 13 = 3, while N = 40 / 12.5664 = 3.183.
-            dblOutputNrem = CLng(4 * dblOutputAR) \ CLng(3.1416 * (dblInputD ^ 2)) 'CLng is rounding function; use precise value of pie (3.14159265359) for more accurate answers (3.1416 provides same answer as DOT example)
+            ' Nrem is the whole part of N. Example: AR = 10, D = 2 gives N = 40 / 12.5664 = 3.183,
+            ' so Nrem = 3.
+            dblOutputNrem = Int(dblOutputN) 'Int drops the fraction of N
             dblOutputRnd = dblOutputN - dblOutputNrem
             ' Rounds the barrel count to a whole number, with a fraction of 0.5 or more rounding
             ' up. With N = 3.183 and Nrem = 3, Rnd = 0.183, so N = 3.

@@ -34,6 +34,8 @@ Partial Class frmCulverts
         Me.btnBoxHeadOC = New System.Windows.Forms.Button()
         Me.btnArchHeadOC = New System.Windows.Forms.Button()
         Me.btnRoundHeadOC = New System.Windows.Forms.Button()
+        Me.btnOvalHeadOC = New System.Windows.Forms.Button()
+        Me.Label13 = New System.Windows.Forms.Label()
         Me.Label12 = New System.Windows.Forms.Label()
         Me.Label11 = New System.Windows.Forms.Label()
         Me.Label10 = New System.Windows.Forms.Label()
@@ -50,7 +52,7 @@ Partial Class frmCulverts
         'btnCulvertVout
         '
         Me.btnCulvertVout.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnCulvertVout.Location = New System.Drawing.Point(12, 428)
+        Me.btnCulvertVout.Location = New System.Drawing.Point(12, 468)
         Me.btnCulvertVout.Name = "btnCulvertVout"
         Me.btnCulvertVout.Size = New System.Drawing.Size(203, 33)
         Me.btnCulvertVout.TabIndex = 58
@@ -110,7 +112,7 @@ Partial Class frmCulverts
         'btnHWdepthOC
         '
         Me.btnHWdepthOC.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnHWdepthOC.Location = New System.Drawing.Point(12, 388)
+        Me.btnHWdepthOC.Location = New System.Drawing.Point(12, 428)
         Me.btnHWdepthOC.Name = "btnHWdepthOC"
         Me.btnHWdepthOC.Size = New System.Drawing.Size(203, 33)
         Me.btnHWdepthOC.TabIndex = 63
@@ -157,10 +159,29 @@ Partial Class frmCulverts
         Me.btnRoundHeadOC.Text = "Round Culvert - Head - OC"
         Me.btnRoundHeadOC.UseVisualStyleBackColor = True
         '
+        'btnOvalHeadOC
+        '
+        Me.btnOvalHeadOC.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnOvalHeadOC.Location = New System.Drawing.Point(12, 388)
+        Me.btnOvalHeadOC.Name = "btnOvalHeadOC"
+        Me.btnOvalHeadOC.Size = New System.Drawing.Size(203, 33)
+        Me.btnOvalHeadOC.TabIndex = 64
+        Me.btnOvalHeadOC.Text = "Oval Pipe - Head - OC"
+        Me.btnOvalHeadOC.UseVisualStyleBackColor = True
+        '
+        'Label13
+        '
+        Me.Label13.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.Label13.Location = New System.Drawing.Point(222, 388)
+        Me.Label13.Name = "Label13"
+        Me.Label13.Size = New System.Drawing.Size(410, 33)
+        Me.Label13.TabIndex = 96
+        Me.Label13.Text = "Calculate the head (H) for an oval pipe culvert under outlet control (OC)."
+        '
         'Label12
         '
         Me.Label12.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label12.Location = New System.Drawing.Point(222, 388)
+        Me.Label12.Location = New System.Drawing.Point(222, 428)
         Me.Label12.Name = "Label12"
         Me.Label12.Size = New System.Drawing.Size(410, 33)
         Me.Label12.TabIndex = 95
@@ -207,7 +228,7 @@ Partial Class frmCulverts
         'Label7
         '
         Me.Label7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Label7.Location = New System.Drawing.Point(222, 428)
+        Me.Label7.Location = New System.Drawing.Point(222, 468)
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(410, 33)
         Me.Label7.TabIndex = 90
@@ -267,7 +288,8 @@ Partial Class frmCulverts
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(644, 504)
+        Me.ClientSize = New System.Drawing.Size(644, 544)
+        Me.Controls.Add(Me.Label13)
         Me.Controls.Add(Me.Label12)
         Me.Controls.Add(Me.Label11)
         Me.Controls.Add(Me.Label10)
@@ -280,6 +302,7 @@ Partial Class frmCulverts
         Me.Controls.Add(Me.Label3)
         Me.Controls.Add(Me.Label2)
         Me.Controls.Add(Me.btnHWdepthOC)
+        Me.Controls.Add(Me.btnOvalHeadOC)
         Me.Controls.Add(Me.btnAnyHeadOC)
         Me.Controls.Add(Me.btnBoxHeadOC)
         Me.Controls.Add(Me.btnArchHeadOC)
@@ -308,6 +331,8 @@ Partial Class frmCulverts
     Friend WithEvents btnBoxHeadOC As System.Windows.Forms.Button
     Friend WithEvents btnArchHeadOC As System.Windows.Forms.Button
     Friend WithEvents btnRoundHeadOC As System.Windows.Forms.Button
+    Friend WithEvents btnOvalHeadOC As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label12 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents Label10 As System.Windows.Forms.Label

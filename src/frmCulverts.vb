@@ -59,6 +59,11 @@ Public Class frmCulverts
         newFrmCulvertBoxOC.Show(Me)
     End Sub
 
+    Private Sub btnOvalHeadOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOvalHeadOC.Click
+        Dim newFrmCulvertOvalOC As New frmCulvertOvalOC
+        newFrmCulvertOvalOC.Show(Me)
+    End Sub
+
     Private Sub btnHWdepthOC_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHWdepthOC.Click
         ' The description beside this button asks for the head to be computed first by a head
         ' calculator; this handler opens the form whatever else is open.

@@ -68,7 +68,7 @@ Public Class frmCulvertsArchPipeOC
                 dblInputL = dblInputL * 3.280839895
                 dblInputQ = dblInputQ * 35.314666213
             End If
-            dblOutputH = (2.46 * (1 + dblInputKe) / (dblInputB * dblInputD) ^ 2 + 350.7 * dblInputn ^ 2 * dblInputL / ((dblInputB * dblInputD) ^ 2) * dblInputD ^ (4 / 3)) * (dblInputQ / 10) ^ 2
+            dblOutputH = (2.46 * (1 + dblInputKe) / (dblInputB * dblInputD) ^ 2 + 350.7 * dblInputn ^ 2 * dblInputL / ((dblInputB * dblInputD) ^ 2 * dblInputD ^ (4 / 3))) * (dblInputQ / 10) ^ 2
             ' Converts H from feet back to metres, then re-parses the saved text to restore the
             ' metric inputs. Without this, a second click would convert the already-converted
             ' values again.

@@ -66,7 +66,7 @@ Public Class frmDensity
             End If
 
             If lstConvertFrm.Text = "Grams per Cubic Centimeter" And lstConvertto.Text = "Tons per Cubic Yard" Then
-                Input = Input * 1.441769
+                Input = Input * 0.8427775
                 lblOutput.Text = Input.ToString()
             End If
 
@@ -89,7 +89,7 @@ Public Class frmDensity
             End If
 
             If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Pounds per Cubic Foot" Then
-                Input = Input * 0.6242796
+                Input = Input * 0.06242796
                 lblOutput.Text = Input.ToString()
             End If
 
@@ -99,7 +99,7 @@ Public Class frmDensity
             End If
 
             If lstConvertFrm.Text = "Kilograms per Cubic Meter" And lstConvertto.Text = "Tons per Cubic Yard" Then
-                Input = Input * 0.001441769
+                Input = Input * 0.0008427775
                 lblOutput.Text = Input.ToString()
             End If
 
@@ -127,7 +127,7 @@ Public Class frmDensity
                 lblOutput.Text = Input.ToString()
             End If
             If lstConvertFrm.Text = "Ounces per Gallon" And lstConvertto.Text = "Tons per Cubic Yard" Then
-                Input = Input * 0.01079762
+                Input = Input * 0.006311688
                 lblOutput.Text = Input.ToString()
             End If
 
@@ -159,7 +159,7 @@ Public Class frmDensity
             End If
 
             If lstConvertFrm.Text = "Pounds per Cubic Foot" And lstConvertto.Text = "Tons per Cubic Yard" Then
-                Input = Input * 0.02309492
+                Input = Input * 0.0135
                 lblOutput.Text = Input.ToString()
             End If
 
@@ -193,33 +193,33 @@ Public Class frmDensity
             End If
 
             If lstConvertFrm.Text = "Pounds per Cubic Inch" And lstConvertto.Text = "Tons per Cubic Yard" Then
-                Input = Input * 39.90802
+                Input = Input * 23.328
                 lblOutput.Text = Input.ToString()
             End If
 
             'Convert Tons per Cubic Yard
 
             If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Grams per Cubic Centimeter" Then
-                Input = Input * 0.6935925
+                Input = Input * 1.186553
                 lblOutput.Text = Input.ToString()
             End If
             If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Kilograms per Cubic Meter" Then
-                Input = Input * 693.5925
+                Input = Input * 1186.553
                 lblOutput.Text = Input.ToString()
             End If
 
             If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Ounces per Gallon" Then
-                Input = Input * 92.61296
+                Input = Input * 158.4362
                 lblOutput.Text = Input.ToString()
             End If
 
             If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Pounds per Cubic Foot" Then
-                Input = Input * 43.29957
+                Input = Input * 74.07407
                 lblOutput.Text = Input.ToString()
             End If
 
             If lstConvertFrm.Text = "Tons per Cubic Yard" And lstConvertto.Text = "Pounds per Cubic Inch" Then
-                Input = Input * 0.02505762
+                Input = Input * 0.04286694
                 lblOutput.Text = Input.ToString()
             End If
 

@@ -319,7 +319,7 @@ Public Class frmEnergy
                 lblOutput.Text = a.ToString
             End If
             If lstConvertFrm.Text = "Kilogram-force Meters" And lstConvertto.Text = "Horsepower Hours" Then
-                a = (a * 0.00000036530373499)
+                a = (a * 0.0000036530373499)
                 lblOutput.Text = a.ToString
             End If
             If lstConvertFrm.Text = "Kilogram-force Meters" And lstConvertto.Text = "Joules" Then

@@ -31,16 +31,17 @@ Public Class frmHeadPSI
 
 
         If blnInputhf Then ' calculate pf - metric or english
+            Dim dblhf As Double = dblInputhf ' a copy, so a second click does not convert again
 
             If cbxMetric.Checked Then 'convert to english units
 
-                dblInputhf = dblInputhf * 3.280839895  ' convert meters into ft
+                dblhf = dblhf * 3.280839895  ' convert meters into ft
 
             End If
 
             ' Every formula runs in English units: 0.4328 psi per foot of head. Example: 10 m
             ' becomes 32.81 ft, 14.20 psi, about 97.90 kPa.
-            dblOutputpf = 0.4328 * dblInputhf ' calc
+            dblOutputpf = 0.4328 * dblhf ' calc
 
             If cbxMetric.Checked Then
 
@@ -54,17 +55,18 @@ Public Class frmHeadPSI
         End If
 
         If blnInputpf Then ' calculate hf - metric or english
+            Dim dblpf As Double = dblInputpf ' a copy, so a second click does not convert again
 
 
             If cbxMetric.Checked Then 'convert metric to english units for calculations 
 
-                dblInputpf = dblInputpf * (0.1450377) ' convert Kpa to PSI
+                dblpf = dblpf * (0.1450377) ' convert Kpa to PSI
 
             End If
 
             ' 2.3106 ft of head per psi. Example: 100 kPa becomes 14.50 psi, 33.51 ft, about 10.21
             ' m.
-            dblOutputhf = 2.3106 * dblInputpf
+            dblOutputhf = 2.3106 * dblpf
             If cbxMetric.Checked Then
 
                 dblOutputhf = dblOutputhf * (0.3048) ' convert english Ft into Meters

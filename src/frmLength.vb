@@ -97,7 +97,7 @@ Public Class frmLength
 
 
             If lstConvertFrm.Text = "Inches" And lstConvertto.Text = "Feet" Then
-                resultd = resultd * 0.000083333333333
+                resultd = resultd * 0.083333333333
                 lblOutput.Text = resultd.ToString
             End If
 
@@ -314,7 +314,7 @@ Public Class frmLength
             End If
 
             If lstConvertFrm.Text = "Millimeters" And lstConvertto.Text = "Miles" Then
-                resultd = resultd * 0.0000062137119224
+                resultd = resultd * 0.00000062137119224
                 lblOutput.Text = resultd.ToString
             End If
 
@@ -329,7 +329,7 @@ Public Class frmLength
             End If
 
             If lstConvertFrm.Text = "Millimeters" And lstConvertto.Text = "Nautical Miles" Then
-                resultd = resultd * 0.0000053995680346
+                resultd = resultd * 0.00000053995680346
                 lblOutput.Text = resultd.ToString
             End If
 

@@ -27,7 +27,7 @@ Public Class frmPipeFrictResist
             If cbxMetric.Checked = True Then
                 dblInputA = dblInputA * 3.280839893
                 dblInputCs = dblInputCs * 0.020885434304149134
-                dblInputw = dblInputw * 0.6242796
+                dblInputw = dblInputw * 0.06242796
                 dblInputH = dblInputH * 3.280839895
                 dblInputD = dblInputD * 0.03937007874
             End If
@@ -38,7 +38,7 @@ Public Class frmPipeFrictResist
 
             ' 0.01745329252 converts degrees to radians, and fp scales the angle before the
             ' tangent is taken.
-            dblOutputf = dblInputA * dblInputfc * dblInputCs + 3.1416 * dblInputw * dblInputR * dblInputD * Math.Tan(dblInputAngle * 0.01745329252 * dblInputfp)
+            dblOutputf = dblInputA * dblInputfc * dblInputCs + 3.1416 * dblInputw * dblInputR * dblInputH * dblInputD * Math.Tan(dblInputAngle * 0.01745329252 * dblInputfp)
             ' VB evaluates ^ from left to right, so the last term is (tan^2)^0.5, the size of the
             ' tangent.
             dblOutputs = dblInputw * (dblInputH + dblInputD / 2) * (Math.Tan((45 + dblInputAngle / 2) * 0.01745329252)) ^ 2 + 2 * dblInputCs * (Math.Tan((45 + dblInputAngle / 2) * 0.01745329252)) ^ 2 ^ 0.5

@@ -23,7 +23,7 @@ Public Class frmTrenchLDFlexPipe
             ' unit systems.
             If cbxMetric.Checked = True Then '200902 added
                 dblH = dblH * (3.280839895) ' m to feet
-                dblW = dblW * (0.6242796) ' kg/m3 to pcf
+                dblW = dblW * (0.06242796) ' kg/m3 to pcf
                 dblBc = dblBc * (0.03937007874) ' millimeters to inches
             End If
 

@@ -19,7 +19,12 @@ Public Class frmZalviTor
         ' then comes from the second call.
         If license.ValidateLicenseAtStartup(String.Empty, bVersionUpdateValid, sMessage, bShowPurchaseForm) = False Then
             If license.ValidateLicenseAtStartup(Environment.MachineName, bVersionUpdateValid, sMessage, bShowPurchaseForm) = False Then
-                System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\ZALVITOR Trial License Key.txt")
+                ' The trial key file is there only on a Windows installation; without it the
+                ' licence dialog still follows.
+                Try
+                    System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\ZALVITOR Trial License Key.txt")
+                Catch ex As System.ComponentModel.Win32Exception
+                End Try
 
                 DisplayLicenseForm()
             End If

@@ -1,0 +1,24 @@
+Public Class PrintTests
+    Inherits FormTest
+
+    <Fact>
+    Public Sub PrintSendsTheCalculatorAsOnePage()
+        Dim folder As String = IO.Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+        Dim before As Integer = If(IO.Directory.Exists(folder), IO.Directory.GetFiles(folder, "*.pdf").Length, 0)
+        Dim weir As frmWeirRectangle = Shown(Of frmWeirRectangle)()
+        weir.txtbxH.Text = "1"
+        weir.txtbxB.Text = "10"
+        weir.txtbxY.Text = "3"
+        weir.btnCalculate.PerformClick()
+        weir.ToolStripMenuItem4.PerformClick()
+        Dim printed As String() = {}
+        For attempt As Integer = 1 To 100
+            If IO.Directory.Exists(folder) Then printed = IO.Directory.GetFiles(folder, "*.pdf")
+            If printed.Length > before Then Exit For
+            Threading.Thread.Sleep(100)
+        Next
+        Assert.Equal(before + 1, printed.Length)
+        Dim newest As String = printed.OrderBy(Function(p) IO.File.GetLastWriteTime(p)).Last()
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(newest), "/Type\s*/Page\b").Count)
+    End Sub
+End Class
