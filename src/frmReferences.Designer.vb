@@ -34,14 +34,14 @@ Partial Class frmReferences
                     "Collection/Pumping and Water Distribution", "Chow, Open Channel Hydraulics", "Larry W. Mays, StormWater Collection System Design Handbook", "HEC-22"})
         Me.lstReferences.Location = New System.Drawing.Point(0, 0)
         Me.lstReferences.Name = "lstReferences"
-        Me.lstReferences.Size = New System.Drawing.Size(544, 95)
+        Me.lstReferences.Size = New System.Drawing.Size(664, 95)
         Me.lstReferences.TabIndex = 0
         '
         'frmReferences
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
-        Me.ClientSize = New System.Drawing.Size(544, 95)
+        Me.ClientSize = New System.Drawing.Size(664, 95)
         Me.Controls.Add(Me.lstReferences)
         Me.Name = "frmReferences"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
