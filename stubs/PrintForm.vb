@@ -1,10 +1,6 @@
 ' Small working replacement for the PrintForm component of Visual Basic PowerPacks,
 ' which no package registry serves. Print draws the form (its whole window or its
 ' client area) to an image and prints it as one page through System.Drawing.Printing.
-Imports System.ComponentModel
-Imports System.Drawing
-Imports System.Drawing.Printing
-Imports System.Windows.Forms
 
 Namespace Microsoft.VisualBasic.PowerPacks.Printing
     Public Class PrintForm

@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 ''' <summary>
 ''' Drives the program's windows as a user would: shows forms, clicks, and answers the
 ''' modal dialogs (pickers, Open and Save) while they are open.
