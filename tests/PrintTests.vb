@@ -12,13 +12,16 @@ Public Class PrintTests
         weir.btnCalculate.PerformClick()
         weir.ToolStripMenuItem4.PerformClick()
         Dim printed As String() = {}
+        Dim newest As String = ""
         For attempt As Integer = 1 To 100
             If IO.Directory.Exists(folder) Then printed = IO.Directory.GetFiles(folder, "*.pdf")
-            If printed.Length > before Then Exit For
+            If printed.Length > before Then
+                newest = IO.File.ReadAllText(printed.OrderBy(Function(p) IO.File.GetLastWriteTime(p)).Last())
+                If newest.Contains("%%EOF") Then Exit For
+            End If
             Threading.Thread.Sleep(100)
         Next
         Assert.Equal(before + 1, printed.Length)
-        Dim newest As String = printed.OrderBy(Function(p) IO.File.GetLastWriteTime(p)).Last()
-        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(IO.File.ReadAllText(newest), "/Type\s*/Page\b").Count)
+        Assert.Equal(1, System.Text.RegularExpressions.Regex.Matches(newest, "/Type\s*/Page\b").Count)
     End Sub
 End Class
