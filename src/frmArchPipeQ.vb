@@ -62,8 +62,8 @@ Public Class frmArchPipeQ
                 dblInputB = dblInputB * 0.03937007874
             End If
 
-            ' If no fill option is checked, R and A keep their previous values, which are 0 before
-            ' the first calculation.
+            ' If no fill option is checked, nothing is calculated and the outputs keep what they
+            ' showed before.
             If rbtnFull.Checked = True Then
                 dblInputR = 0.299 * (dblInputD / 12)    'Using 12 to get ft
                 ' Area is a factor times rise times span, in square feet. For example, full with D
@@ -76,6 +76,8 @@ Public Class frmArchPipeQ
             ElseIf rbtnHalf.Checked = True Then
                 dblInputR = 0.312 * (dblInputD / 12)
                 dblInputA = 0.451 * (dblInputD / 12 * (dblInputB / 12))
+            Else
+                Exit Sub
             End If
 
             ' This is always the English form with 1.486, and metric output is converted
@@ -139,6 +141,8 @@ Public Class frmArchPipeQ
                 objWriter.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked = True Then
                 objWriter.WriteLine("Half")
+            Else
+                objWriter.WriteLine("")
             End If
 
             objWriter.WriteLine(txtbxD.Text)
