@@ -61,8 +61,7 @@ Public Class frmArchPipeS
                 dblInputB = dblInputB * 0.03937007874
                 dblInputQ = dblInputQ * 35.314666213
             End If
-            ' If no fill level is selected, R and A keep their values from the previous
-            ' calculation.
+            ' If no fill level is selected, nothing is calculated.
             If rbtnFull.Checked Then
                 ' D/12 and B/12 turn inches into feet. R is a fixed fraction of the rise, and A is
                 ' a fixed fraction of rise times span.
@@ -74,6 +73,8 @@ Public Class frmArchPipeS
             ElseIf rbtnHalf.Checked Then
                 dblInputR = 0.312 * (dblInputD / 12)
                 dblInputA = 0.451 * ((dblInputD / 12) * (dblInputB / 12))
+            Else
+                Exit Sub
             End If
 
             ' S = (nQ / (1.486 A R^(2/3)))^2. For example, D = B = 12 in, full, Q = 1 cfs and n =
@@ -117,6 +118,8 @@ Public Class frmArchPipeS
                 srOutput.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked = True Then
                 srOutput.WriteLine("Half")
+            Else
+                srOutput.WriteLine("")
             End If
 
             srOutput.WriteLine(txtbxD.Text)
