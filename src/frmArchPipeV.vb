@@ -52,6 +52,8 @@ Public Class frmArchPipeV
                 dblInputR = 0.364 * (dblD / 12)
             ElseIf rbtnHalf.Checked = True Then
                 dblInputR = 0.312 * (dblD / 12)
+            Else
+                Exit Sub
             End If
             ' Manning's equation with the English constant 1.486 gives V in feet per second. With
             ' R = 0.598, n = 0.013 and S = 0.01, V = 114.31 × 0.710 × 0.1 ≈ 8.11 fps.
@@ -100,6 +102,8 @@ Public Class frmArchPipeV
                 strOutput.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked = True Then
                 strOutput.WriteLine("Half")
+            Else
+                strOutput.WriteLine("")
             End If
             strOutput.WriteLine(txtbxD.Text)
             strOutput.WriteLine(txtbxB.Text)
