@@ -84,9 +84,8 @@ Public Class frmChannelVTrapezoid
             End If
 
 
-            ' When both sides are vertical, nothing is computed and the old outputs stay on
-            ' screen.
-            If dblInputs1 > 0 Or dblInputs2 > 0 Then
+            ' When both sides are vertical, the channel is computed as a rectangle.
+            If dblInputs1 >= 0 Or dblInputs2 >= 0 Then
 
                 'Opposite Leg / Adjacent Leg = Tan(x)
                 If dblInputs1 > 0 Then
