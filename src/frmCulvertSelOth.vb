@@ -39,9 +39,11 @@ Public Class frmCulvertSelOth
             dblOutputNrem = Int(dblOutputN)
             dblOutputRnd = dblOutputN - dblOutputNrem
             ' Rounds half up to a whole barrel count: N of 2.5 gives 3 and 2.25 gives 2. An N
-            ' below 0.5 rounds to 0 barrels, and Q divided by that 0 shows Infinity.
+            ' above 0 and below 0.5 still gives 1 barrel.
             If dblOutputRnd >= 0.5 Then
                 dblOutputN = dblOutputNrem + 1
+            ElseIf dblOutputNrem = 0 And dblOutputN > 0 Then
+                dblOutputN = 1
             Else : dblOutputN = dblOutputNrem
             End If
             lblOutputN.Text = FormatNumber(dblOutputN.ToString, 2)
