@@ -244,7 +244,7 @@ Partial Class frmCulvertsICSubmerged
         Me.Label21.Name = "Label21"
         Me.Label21.Size = New System.Drawing.Size(206, 13)
         Me.Label21.TabIndex = 245
-        Me.Label21.Text = "HW = Dc(Q/AD^0.5)^2 + DY - 0.5DS^2 ="
+        Me.Label21.Text = "HW = Dc(Q/AD^0.5)^2 + DY - 0.5DS ="
         '
         'txtbxA
         '

@@ -83,9 +83,9 @@ Public Class frmCulvertsICSubmerged
 
             ' Evaluated in feet, square feet and cfs with c and Y applied unchanged, so metric
             ' inputs are converted first and the result back. The exponent binds before
-            ' multiplication, so only S is squared. Example: D=4, A=16, Q=100, c=0.04, Y=0.7,
-            ' S=0.01 gives 1.5625 + 2.8 - 0.0002 = 4.3623.
-            dblOutputHW = dblD * dblInputc * (dblQ / (dblA * (dblD ^ 0.5))) ^ 2 + dblD * dblInputY - dblD * 0.5 * dblInputS ^ 2
+            ' multiplication, so only the discharge term is squared. Example: D=4, A=16, Q=100, c=0.04, Y=0.7,
+            ' S=0.01 gives 1.5625 + 2.8 - 0.02 = 4.3425.
+            dblOutputHW = dblD * dblInputc * (dblQ / (dblA * (dblD ^ 0.5))) ^ 2 + dblD * dblInputY - dblD * 0.5 * dblInputS
 
             ' Converts the result back to metres.
             If cbxMetric.Checked = True Then dblOutputHW = dblOutputHW * 0.3048 'ft to m

@@ -73,15 +73,15 @@ Public Class CulvertTests
     <Fact>
     Public Sub SubmergedInletHeadwaterAndClear()
         Dim f As frmCulvertsICSubmerged = Shown(Of frmCulvertsICSubmerged)()
-        ' HW = Dc(Q/AD^0.5)^2 + DY - 0.5DS^2 = 5*0.0398*(120/(20*5^0.5))^2 + 5*0.67 - 0.5*5*0.02^2 = 1.433 + 3.35 - 0.001
+        ' HW = Dc(Q/AD^0.5)^2 + DY - 0.5DS = 5*0.0398*(120/(20*5^0.5))^2 + 5*0.67 - 0.5*5*0.02 = 1.433 + 3.35 - 0.05
         f.txtbxA.Text = "20" : f.txtbxQ.Text = "120" : f.txtbxS.Text = "0.02" : f.txtbxD.Text = "5" : f.txtbxc.Text = "0.0398" : f.txtbxY.Text = "0.67"
         f.btnCalc.PerformClick()
-        Assert.Equal("4.782", f.lblOutputHW.Text)
-        ' Metric: A 1.44 sm = 15.500 sf, Q 3 cms = 105.944 cfs, D 1.2 m = 3.937 ft; HW = 4.498 ft = 1.371 m
+        Assert.Equal("4.733", f.lblOutputHW.Text)
+        ' Metric: A 1.44 sm = 15.500 sf, Q 3 cms = 105.944 cfs, D 1.2 m = 3.937 ft; HW = 4.458 ft = 1.359 m
         f.cbxMetric.Checked = True
         f.txtbxA.Text = "1.44" : f.txtbxQ.Text = "3" : f.txtbxD.Text = "1.2"
         f.btnCalc.PerformClick()
-        Assert.Equal("1.371", f.lblOutputHW.Text)
+        Assert.Equal("1.359", f.lblOutputHW.Text)
         f.txtbxTitle.Text = "Inlet"
         f.btnClear.PerformClick()
         Assert.All({f.txtbxTitle, f.txtbxA, f.txtbxQ, f.txtbxS, f.txtbxD, f.txtbxc, f.txtbxY, f.lblOutputHW}, Sub(c) Assert.Equal("", c.Text))
@@ -208,7 +208,7 @@ Public Class CulvertTests
         f.btnCalc.PerformClick()
         SaveThenOpen(f.ToolStripMenuItem3, f.btnClear, f.ToolStripMenuItem1)
         Assert.True(f.cbxMetric.Checked)
-        Assert.Equal({"Culvert 1", "1.44", "3", "0.02", "1.2", "0.0398", "0.67", "1.371"},
+        Assert.Equal({"Culvert 1", "1.44", "3", "0.02", "1.2", "0.0398", "0.67", "1.359"},
                      {f.txtbxTitle.Text, f.txtbxA.Text, f.txtbxQ.Text, f.txtbxS.Text, f.txtbxD.Text, f.txtbxc.Text, f.txtbxY.Text, f.lblOutputHW.Text})
     End Sub
 End Class
