@@ -58,11 +58,12 @@ Public Class frmFFBendrDsix
                 dblOutputH = dblOutputK * ((dblV) ^ 2 / (64.4))
             End If
 
+            Dim dblH As Double = dblOutputH
             If cbxMetric.Checked = True Then
                 ' Converts the head from ft back to m.
-                dblOutputH = dblOutputH * 0.3048
+                dblH = dblH * 0.3048
             End If
-            lblOutput.Text = FormatNumber(dblOutputH.ToString, 3)
+            lblOutput.Text = FormatNumber(dblH.ToString, 3)
         Else
             Exit Sub
         End If
@@ -163,6 +164,7 @@ Public Class frmFFBendrDsix
         txtbxTitle.Text = ""
         txtbxV1.Text = ""
         txtbxAngleD.Text = ""
+        lblOutputK.Text = ""
         lblOutput.Text = ""
     End Sub
 End Class
