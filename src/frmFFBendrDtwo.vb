@@ -49,11 +49,15 @@ Public Class frmFFBendrDtwo
                 lblOutputK.Text = FormatNumber(dblOutputK.ToString, 2)
                 dblOutputH = dblOutputK * ((dblInputV1 ^ 2) / 64.4)
             End If
-            If cbxMetric.Checked = True Then
-                ' Feet back to metres.
-                dblOutputH = dblOutputH * 0.3048
+            If dblInputAngleD >= 40 And dblInputAngleD <= 90 Then
+                If cbxMetric.Checked = True Then
+                    ' Feet back to metres.
+                    dblOutputH = dblOutputH * 0.3048
+                End If
+                lblOutput.Text = FormatNumber(dblOutputH.ToString, 3)
+            Else
+                lblOutput.Text = ""
             End If
-            lblOutput.Text = FormatNumber(dblOutputH.ToString, 3)
         End If
     End Sub
 
