@@ -175,7 +175,7 @@ Partial Class frmInletSlottedWeir
         Me.Label7.Name = "Label7"
         Me.Label7.Size = New System.Drawing.Size(118, 13)
         Me.Label7.TabIndex = 150
-        Me.Label7.Text = "L = Q/(3.125(d^3)/2) = "
+        Me.Label7.Text = "L = Q/(3.125(d^3/2)) = "
         '
         'btnCalculate
         '

@@ -25,9 +25,9 @@ Public Class frmInletSlottedWeir
                 dblCalcQ = dblCalcQ * 35.314666213
             End If
 
-            ' This computes (3.125 * d^3) / 2, since ^ binds tighter than * and /. For example, d
-            ' = 2 and Q = 5 give 5 / 12.5 = 0.4.
-            dblOutputL = dblCalcQ / (3.125 * dblCalcd ^ 3 / 2)
+            ' This computes 3.125 * d^1.5, with the exponent grouped since ^ binds tighter than *
+            ' and /. For example, d = 4 and Q = 25 give 25 / 25 = 1.
+            dblOutputL = dblCalcQ / (3.125 * dblCalcd ^ (3 / 2))
 
             If cbxMetric.Checked = True Then
                 ' The result comes out in feet, and this converts it to metres for metric input.

@@ -50,17 +50,17 @@ Public Class StormDrainsTests
     Public Sub SlottedInletWeirAndOrifice()
         Dim w = Shown(Of frmInletSlottedWeir)()
         Dim o = Shown(Of frmInletSlottedOr)()
-        ' Weir: L = Q/(3.125(d^3)/2) = 0.5 / (3.125 * 2^3 / 2) = 0.040 ft
+        ' Weir: L = Q/(3.125(d^3/2)) = 0.5 / (3.125 * 2^1.5) = 0.057 ft
         ' Orifice: L = Q/(0.5w((2gd)^0.5)) = 1 / (0.5 * 0.146 * (64.4 * 3/12)^0.5) = 3.414 ft
         w.txtbxQ.Text = "0.5" : w.txtbxd.Text = "2" : w.btnCalculate.PerformClick()
         o.txtbxQ.Text = "1" : o.txtbxw.Text = "0.146" : o.txtbxd.Text = "3" : o.btnCalculate.PerformClick()
-        Assert.Equal("0.040", w.lblOutput.Text)
+        Assert.Equal("0.057", w.lblOutput.Text)
         Assert.Equal("3.414", o.lblOutput.Text)
-        ' Weir: Q = 0.014 cms = 0.4944 cfs, d = 50 mm = 1.9685 in: L = 0.4944 / (3.125 * 1.9685^3 / 2) = 0.0415 ft = 0.013 m
+        ' Weir: Q = 0.014 cms = 0.4944 cfs, d = 50 mm = 1.9685 in: L = 0.4944 / (3.125 * 1.9685^1.5) = 0.0573 ft = 0.017 m
         ' Orifice: 0.03 / (0.5 * 0.045 * (2 * 9.81456 * 0.075)^0.5) = 1.099 m
         w.cbxMetric.Checked = True : w.txtbxQ.Text = "0.014" : w.txtbxd.Text = "50" : w.btnCalculate.PerformClick()
         o.cbxMetric.Checked = True : o.txtbxQ.Text = "0.03" : o.txtbxw.Text = "0.045" : o.txtbxd.Text = "75" : o.btnCalculate.PerformClick()
-        Assert.Equal("0.013", w.lblOutput.Text)
+        Assert.Equal("0.017", w.lblOutput.Text)
         Assert.Equal("1.099", o.lblOutput.Text)
     End Sub
 
