@@ -79,12 +79,13 @@ Public Class frmMHBend
 
             End If
             'convert output to metric
+            Dim dblH As Double = dblOutputH
             If cbxMetric.Checked = True Then
                 ' H was computed in feet and is shown in metres when Metric is checked.
-                dblOutputH *= 0.3048
+                dblH *= 0.3048
             End If
 
-            lblOutput.Text = FormatNumber(dblOutputH.ToString, 3)
+            lblOutput.Text = FormatNumber(dblH.ToString, 3)
 
         End If
     End Sub
