@@ -69,7 +69,7 @@ Public Class frmMHBendCurved
             End If
 
             ' H was computed in feet, so it is turned back into meters for metric input.
-            If cbxMetric.Checked = True Then
+            If cbxMetric.Checked = True And dblInputAngleD > 0.0 And dblInputAngleD <= 90.0 Then
                 dblOutputH = dblOutputH * 0.3048 'Convert feet to meters
             End If
 
