@@ -64,7 +64,7 @@ Public Class frmMHJunction
             ' 32.2 is g in ft/s², and 0.01745329252 turns degrees into radians. For example, with
             ' Q2=10, A2=2, Q1=8, A1=2 and Q3=0, this gives (100/64.4 - 64/64.4)/2 = 0.2795, plus
             ' D2-D1.
-            dblOutputH = ((((dblInputQ2 ^ 2) / (32.2 * dblInputA2)) - ((dblInputQ1 ^ 2) / (32.2 * dblInputA1)) - ((dblInputQ3 ^ 2) / (32.2 * dblInputA3) * Math.Cos(dblInputAngle * 0.01745329252))) / ((dblInputA1 + dblInputA2) / 2)) + dblInputD2 - dblInputD1
+            dblOutputH = ((((dblInputQ2 ^ 2) / (32.2 * dblInputA2)) - ((dblInputQ1 ^ 2) / (32.2 * dblInputA1)) - (If(dblInputQ3 = 0, 0.0, (dblInputQ3 ^ 2) / (32.2 * dblInputA3)) * Math.Cos(dblInputAngle * 0.01745329252))) / ((dblInputA1 + dblInputA2) / 2)) + dblInputD2 - dblInputD1
             If cbxMetric.Checked = True Then
                 ' This converts the English result back to metres so it matches the units the user
                 ' entered.
