@@ -187,7 +187,7 @@ Public Class frmMass
                 lblOutput.Text = n.ToString
             End If
             If lstConvertFrm.Text = "Ounces" And lstConvertto.Text = "Ounces (Troy)" Then
-                n = n * 0.9114594
+                n = n * 0.9114583
                 lblOutput.Text = n.ToString
             End If
             If lstConvertFrm.Text = "Ounces" And lstConvertto.Text = "Pounds" Then
