@@ -24,6 +24,7 @@ Public Class frmOpenChannels
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Abort) Then frm2.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Ignore) Then frm1.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Cancel) Then frm0.Show(Me)
+        DialogBox.Dispose()
 
     End Sub
 
@@ -46,6 +47,7 @@ Public Class frmOpenChannels
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Abort) Then frm2.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Ignore) Then frm1.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Cancel) Then frm0.Show(Me)
+        DialogBox.Dispose()
 
     End Sub
 
@@ -110,6 +112,7 @@ Public Class frmOpenChannels
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.OK) Then frm3.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Cancel) Then frm2.Show(Me)
         If (DialogBox.DialogResult = Windows.Forms.DialogResult.Abort) Then frm1.Show(Me)
+        DialogBox.Dispose()
 
     End Sub
 End Class
