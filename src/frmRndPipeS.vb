@@ -62,9 +62,8 @@ Public Class frmRndPipeS
 
             'If Flowing Full, set R and A coefficients accordingly.
             If rbtnFull.Checked = True Then
-                ' D is in inches, so dividing by 12 gives feet. If no flow button is checked, R
-                ' and A are not set here and keep the values from the last calculation, or zero
-                ' before the first one.
+                ' D is in inches, so dividing by 12 gives feet. If no flow button is checked, no
+                ' slope is calculated and the output is cleared.
                 dblInputR = 0.25 * (dblInputD / 12)                         ' Compute hydraulic radius  for pipe(Full Flow) in feet
                 dblInputA = 0.785 * ((dblInputD / 12) ^ 2)                  ' Compute area of pipe (Full Flow) in square feet
                 'If Flowing 3/4 Full,set coefficients accordingly.                
@@ -77,6 +76,9 @@ Public Class frmRndPipeS
                 ' perimeter are both halved; only the area factor changes (0.393 against 0.785).
                 dblInputR = 0.25 * (dblInputD / 12)                         ' Compute hydraulic radius  for pipe(1/2 Full Flow) in feet
                 dblInputA = 0.393 * (dblInputD / 12) ^ 2                    ' Compute area of pipe (1/2 Full Flow) in square feet
+            Else
+                lblOutputS.Text = ""
+                Exit Sub
             End If
 
             'Compute Slope (S per Mannings) = ((Qn)/((1/486A)(R^2/3)))^2 per Table 5 Gravity Sewer
@@ -129,6 +131,8 @@ Public Class frmRndPipeS
                 ObjWriter.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked = True Then
                 ObjWriter.WriteLine("Half")
+            Else
+                ObjWriter.WriteLine("")
             End If
             ObjWriter.WriteLine(txtbxD.Text)
             ObjWriter.WriteLine(txtbxQ.Text)
