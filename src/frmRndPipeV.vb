@@ -56,6 +56,9 @@ Public Class frmRndPipeV
                 dblInputR = (0.302 * (dblD / 12))
             ElseIf rbtnHalf.Checked = True Then
                 dblInputR = (0.25 * (dblD / 12))
+            Else
+                lblOutput.Text = ""
+                Exit Sub
             End If
 
             'Calculate velocity
