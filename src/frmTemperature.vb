@@ -1,15 +1,15 @@
 Public Class frmTemperature
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Only typing refreshes the result, since both list handlers above are empty; changing a unit
-    ''' leaves the output as it was until the text changes again.
+    ''' Typing refreshes the result, and both list handlers above call this routine, so changing a unit
+    ''' recalculates the output as well.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
 
@@ -43,7 +43,7 @@ Public Class frmTemperature
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Celsius" And lstConvertto.Text = "Kelvin") Then
-                getInput = getInput + 273.16
+                getInput = getInput + 273.15
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Fahrenheit" And lstConvertto.Text = "Celsius") Then
@@ -55,16 +55,16 @@ Public Class frmTemperature
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Fahrenheit" And lstConvertto.Text = "Kelvin") Then
-                ' 32 gives 491.69 * 5 / 9, about 273.16.
-                getInput = (getInput + 459.69) * 5 / 9
+                ' 32 gives 491.67 * 5 / 9, about 273.15.
+                getInput = (getInput + 459.67) * 5 / 9
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Kelvin" And lstConvertto.Text = "Celsius") Then
-                getInput = getInput - 273.16
+                getInput = getInput - 273.15
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Kelvin" And lstConvertto.Text = "Fahrenheit") Then
-                getInput = getInput * 9 / 5 - 459.69
+                getInput = getInput * 9 / 5 - 459.67
                 lblOutput.Text = getInput.ToString
             End If
             If (lstConvertFrm.Text = "Kelvin" And lstConvertto.Text = "Kelvin") Then
