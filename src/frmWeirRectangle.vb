@@ -154,6 +154,8 @@ Public Class frmWeirRectangle
                 strInputN = "one"
             ElseIf rbtn2.Checked Then
                 strInputN = "two"
+            Else
+                strInputN = "Zero"
             End If
             sw.WriteLine(strInputN)
 
