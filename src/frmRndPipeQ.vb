@@ -41,8 +41,8 @@ Public Class frmRndPipeQ
             If cbxMetric.Checked Then
                 dblInputD = dblInputD * 0.03937007874  'mm to in
             End If
-            ' R and A are ratios times D in feet. If no fill option is checked, both keep their
-            ' last values, which are 0 before the first run.
+            ' R and A are ratios times D in feet. If no fill option is checked, nothing is
+            ' calculated and the outputs are cleared.
             If rbtnFull.Checked Then
                 ' Full pipe: R = D/4 and A = πD²/4 ≈ 0.785D².
                 dblInputR = 0.25 * (dblInputD / 12#)
@@ -54,6 +54,10 @@ Public Class frmRndPipeQ
                 ' Half full gives the same R = D/4 as full, with half the area.
                 dblInputR = 0.25 * (dblInputD / 12#)
                 dblInputA = 0.393 * ((dblInputD / 12#) ^ 2)
+            Else
+                lblOutputCFS.Text = ""
+                lblOutputGPM.Text = ""
+                Exit Sub
             End If
             ' Manning's equation in US units, with A in ft², R in ft and Q in cfs. Metric input
             ' runs through it too, after D is turned into inches. Example: D = 12 in full, n =
@@ -103,6 +107,8 @@ Public Class frmRndPipeQ
                 writer.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked Then
                 writer.WriteLine("Half")
+            Else
+                writer.WriteLine("")
             End If
 
             writer.WriteLine(txtbxD.Text)

@@ -99,6 +99,8 @@ Public Class frmRndPipeV
                 strWriter.WriteLine("ThreeFourths")
             ElseIf rbtnHalf.Checked = True Then
                 strWriter.WriteLine("Half")
+            Else
+                strWriter.WriteLine("")
             End If
             strWriter.WriteLine(txtbxD.Text)
             strWriter.WriteLine(txtbxS.Text)
