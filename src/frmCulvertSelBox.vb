@@ -93,6 +93,7 @@ Public Class frmCulvertSelBox
             dblOutputN = Int(dblOutputW / dblInputS)                    'Number of box sections needed
             dblOutputRnd = dblOutputW Mod dblInputS                                    'Modulus Returns the remainder after number is divided by divisor.
             If (dblOutputRnd / dblInputS) >= 0.5 Then dblOutputN = 1 + dblOutputN      'If the remainder is 0.5 of more of "S", add 1 to N. Number of barrels is always an integer, round up.
+            If dblOutputN = 0 And dblOutputW > 0 Then dblOutputN = 1                   'A width below half of S still needs one barrel.
             lblOutputN.Text = dblOutputN.ToString                                      'Number of Rectangular Box Sections Needed
 
             dblOutputQN = dblInputQ / dblOutputN                                'Design Discharge per barrel =Q/N                       

@@ -51,6 +51,8 @@ Public Class frmCulvertSelRnd
             ' up. With N = 3.183 and Nrem = 3, Rnd = 0.183, so N = 3.
             If dblOutputRnd >= 0.5 Then
                 dblOutputN = dblOutputNrem + 1
+            ElseIf dblOutputNrem = 0 And dblOutputN > 0 Then
+                dblOutputN = 1
             Else
                 dblOutputN = dblOutputNrem
             End If
