@@ -134,6 +134,7 @@ Public Class frmFFBendrDtwo
         txtbxTitle.Text = ""
         txtbxV1.Text = ""
         txtbxAngleD.Text = ""
+        lblOutputK.Text = ""
         lblOutput.Text = ""
     End Sub
 
