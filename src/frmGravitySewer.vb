@@ -21,6 +21,7 @@ Public Class frmGravitySewer
         If frmpipe.DialogResult = Windows.Forms.DialogResult.No Then
             frmArchPipeV.Show(Me)
         End If
+        frmpipe.Dispose()
     End Sub
 
     Private Sub btnVolumeFlow_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVolumeFlow.Click
@@ -37,6 +38,7 @@ Public Class frmGravitySewer
         If frmpipe.DialogResult = Windows.Forms.DialogResult.No Then
             frmArchPipeQ.Show(Me)
         End If
+        frmpipe.Dispose()
     End Sub
 
     Private Sub btnSlope_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSlope.Click
@@ -53,6 +55,7 @@ Public Class frmGravitySewer
         If frmpipe.DialogResult = Windows.Forms.DialogResult.No Then
             frmArchPipeS.Show(Me)
         End If
+        frmpipe.Dispose()
     End Sub
 
     Private Sub btnMinorLosses_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMinorLosses.Click
