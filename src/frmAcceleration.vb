@@ -6,21 +6,21 @@
 Public Class frmAcceleration
 
     ''' <summary>
-    ''' Left empty. The conversion and the unit labels are refreshed only from txtInput_TextChanged.
+    ''' Refreshes the conversion and the unit labels for the newly picked source unit.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Left empty. The conversion and the unit labels are refreshed only from txtInput_TextChanged.
+    ''' Refreshes the conversion and the unit labels for the newly picked target unit.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Runs on every edit of txtInput and writes the converted value to lblOutput.
+    ''' Runs on every edit of txtInput and every change of unit, and writes the converted value to lblOutput.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim strIn As String

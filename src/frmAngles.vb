@@ -1,16 +1,17 @@
 Public Class frmAngles
     ''' <summary>
-    ''' Changing a list selection does not recompute the output. The result only updates on the next
-    ''' edit of txtInput.
+    ''' Changing a list selection recomputes the output, as an edit of txtInput does.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Recomputes on every edit of the input box. When the text does not parse, or no list pair
+    ''' Recomputes on every edit of the input box and every change of unit. When the text does not parse, or no list pair
     ''' matches, no branch runs and lblOutput keeps its previous text.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged

@@ -7,17 +7,17 @@ Public Class frmArea
 
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
     ''' Does all the conversion work. It reads both list selections and the typed value, shows the
     ''' unit names, and writes the converted value to lblOutput. The output changes only when this
-    ''' handler runs, which happens whenever the input text changes.
+    ''' handler runs, which happens whenever the input text or a list selection changes.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim strinput As String

@@ -1,15 +1,15 @@
 Public Class frmDensity
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Runs on every TextChanged. Only edits to txtInput refresh the output and unit labels.
-    ''' Picking another unit in either list changes nothing shown until the text changes again.
+    ''' Runs on every TextChanged, and when another unit is picked in either list, so both refresh
+    ''' the output and unit labels.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim strinput As String = txtInput.Text

@@ -5,23 +5,22 @@
 Public Class frmEnergy
 
     ''' <summary>
-    ''' Changing the source unit does not recompute lblOutput or the unit labels. They refresh only
-    ''' when txtInput's text changes.
+    ''' Changing the source unit recomputes lblOutput and the unit labels.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Changing the target unit does not recompute lblOutput or the unit labels either. The user
-    ''' has to edit txtInput to see the new pair.
+    ''' Changing the target unit recomputes lblOutput and the unit labels too.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Runs on every edit of txtInput, so a new result is shown after each keystroke. It parses the
+    ''' Runs on every edit of txtInput and every change of unit, so a new result is shown after each
+    ''' keystroke. It parses the
     ''' text, copies both selected unit names into the unit labels, then runs the one block whose
     ''' source and target names match the two lists. Each conversion is a single multiplication with
     ''' no offset. So 0 stays 0, negative values keep their sign, and doubling the input doubles the

@@ -6,16 +6,15 @@
 Public Class frmFlow
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' The conversion runs only when the input text changes. Picking other units shows no new
-    ''' result until the text is edited again.
+    ''' The conversion runs when the input text changes and when other units are picked.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
 

@@ -6,16 +6,16 @@
 Public Class frmForce
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
   ''' <summary>
-  ''' Runs only when the input text changes. Picking a different unit in either list does not
-  ''' recompute, so the output and unit labels refresh on the next edit of the value.
+  ''' Runs when the input text changes, and when a different unit is picked in either list, so
+  ''' the output and unit labels refresh at once.
   ''' </summary>
   Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
     Dim inputstring As String

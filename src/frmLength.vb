@@ -6,16 +6,16 @@ Public Class frmLength
 
 
     Private Sub lstConvertFrm_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(sender As Object, e As EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Runs on every keystroke. The list selection handlers do no work, so a newly picked unit pair
-    ''' shows only after the next edit of the input text.
+    ''' Runs on every keystroke, and from the list selection handlers, so a newly picked unit pair
+    ''' shows at once.
     ''' </summary>
     Private Sub txtInput_TextChanged(sender As Object, e As EventArgs) Handles txtInput.TextChanged
         Dim resultd As Double

@@ -5,17 +5,18 @@
 Public Class frmMass
 
     ''' <summary>
-    ''' Does nothing. The output is computed only in txtInput_TextChanged, so picking a unit leaves
-    ''' the output and unit labels as they were until the input text changes.
+    ''' The output is computed only in txtInput_TextChanged, so picking a unit runs it to refresh
+    ''' the output and unit labels.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' As with lstConvertFrm_SelectedIndexChanged, a new target unit takes effect only at the next
-    ''' edit of txtInput.
+    ''' As with lstConvertFrm_SelectedIndexChanged, a new target unit takes effect at once.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>

@@ -5,24 +5,22 @@
 Public Class frmPower
 
     ''' <summary>
-    ''' Left empty, so choosing a different source unit does not update the output until the input
-    ''' text changes.
+    ''' Choosing a different source unit updates the output at once.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Left empty, so choosing a different target unit does not update the output until the input
-    ''' text changes.
+    ''' Choosing a different target unit updates the output at once.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
 
     ''' <summary>
-    ''' Recomputes the conversion on every keystroke in txtInput. This is the only place the output
+    ''' Recomputes the conversion on every keystroke in txtInput and every change of unit. This is the only place the output
     ''' is written, so the form has no other conversion path.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged

@@ -5,18 +5,17 @@
 Public Class frmPressure
 
     ''' <summary>
-    ''' Left empty, so picking a source unit does not refresh lblOutput or the unit labels; they
-    ''' change only on the next edit of txtInput.
+    ''' Picking a source unit refreshes lblOutput and the unit labels at once.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Left empty as well, so a new target unit shows only after the input text is edited again.
+    ''' Likewise, a new target unit shows at once.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>

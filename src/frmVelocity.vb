@@ -1,14 +1,17 @@
 Public Class frmVelocity
 
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' This runs on every keystroke in the input box and is the only place the output and both unit
-    ''' labels are written. The unit lists are read here each time rather than remembered.
+    ''' This runs on every keystroke in the input box and every change of unit, and is the only place
+    ''' the output and both unit labels are written. The unit lists are read here each time rather
+    ''' than remembered.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         ' ◄1▓►

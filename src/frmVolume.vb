@@ -7,24 +7,23 @@
 Public Class frmVolume
 
     ''' <summary>
-    ''' Nothing is computed here, so picking a source unit alone changes neither the labels nor the
-    ''' result until txtInput is next edited.
+    ''' Picking a source unit recomputes the labels and the result at once.
     ''' </summary>
     Private Sub lstConvertFrm_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertFrm.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
-    ''' Likewise, a newly picked target unit takes effect only when the input text next changes.
+    ''' Likewise, a newly picked target unit takes effect at once.
     ''' </summary>
     Private Sub lstConvertto_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstConvertto.SelectedIndexChanged
-
+        txtInput_TextChanged(sender, e)
     End Sub
 
     ''' <summary>
     ''' Runs on every change to txtInput, including each keystroke and clearing the box. Both list
-    ''' selections are read at that moment, so the output always reflects the units chosen as of the
-    ''' last edit to the input.
+    ''' selections are read at that moment, and both list handlers call it, so the output always
+    ''' reflects the units chosen.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim aa As String = txtInput.Text
