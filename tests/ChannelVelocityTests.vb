@@ -91,6 +91,10 @@ Public Class ChannelVelocityTests
         f.btnCalculate.PerformClick()
         ' V = 1.00/0.025 × 1.1072 × 0.063246 = 2.801
         Assert.Equal({"9.000", "12.000", "10.301", "1.165", "2.801"}, {f.lblOutputTW.Text, f.lblOutputA.Text, f.lblOutputWp.Text, f.lblOutputR.Text, f.lblOutput.Text})
+        ' Both sides vertical is a rectangle: A = 6, Wp = 2 + 2 + 3 = 7, V = 1.486/0.025 × (6/7)^(2/3) × 0.063246 = 3.392
+        f.cbxMetric.Checked = False : f.txtbxs1.Text = "0" : f.txtbxs2.Text = "0"
+        f.btnCalculate.PerformClick()
+        Assert.Equal({"3.000", "6.000", "7.000", "0.857", "3.392"}, {f.lblOutputTW.Text, f.lblOutputA.Text, f.lblOutputWp.Text, f.lblOutputR.Text, f.lblOutput.Text})
     End Sub
 
     <Fact>

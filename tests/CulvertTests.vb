@@ -68,6 +68,10 @@ Public Class CulvertTests
         f.txtbxHWmax.Text = "2" : f.txtbxDmax.Text = "1" : f.txtbxQ.Text = "3" : f.txtbxA.Text = "0.4"
         f.btnCalc.PerformClick()
         Assert.Equal({"1.500", "1.102", "3.00", "1.000"}, {f.lblOutputHal.Text, f.lblOutputAR.Text, f.lblOutputN.Text, f.lblOutputQN.Text})
+        ' N = 0.45*0.3/1.5^0.5/0.4 = 0.276 still needs one barrel, carrying all of Q
+        f.txtbxQ.Text = "0.3"
+        f.btnCalc.PerformClick()
+        Assert.Equal({"1.00", "0.300"}, {f.lblOutputN.Text, f.lblOutputQN.Text})
     End Sub
 
     <Fact>

@@ -71,6 +71,18 @@ Public Class GravitySewerTests
     End Sub
 
     <Fact>
+    Public Sub WithoutAFillOptionNothingIsCalculatedAndSaveKeepsEveryLine()
+        Dim s = Shown(Of frmRndPipeS)()
+        s.txtbxD.Text = "12" : s.txtbxQ.Text = "3" : s.txtbxn.Text = "0.013"
+        s.btnCalculate.PerformClick()
+        Assert.Equal("", s.lblOutputS.Text)
+        Dim q = Shown(Of frmArchPipeQ)()
+        q.txtbxTitle.Text = "No fill" : q.txtbxD.Text = "18" : q.txtbxB.Text = "22" : q.txtbxS.Text = "0.01" : q.txtbxn.Text = "0.013"
+        SaveThenOpen(q.ToolStripMenuItem3, q.btnClear, q.ToolStripMenuItem1)
+        Assert.Equal({"No fill", "18", "22", "0.01", "0.013"}, {q.txtbxTitle.Text, q.txtbxD.Text, q.txtbxB.Text, q.txtbxS.Text, q.txtbxn.Text})
+    End Sub
+
+    <Fact>
     Public Sub ArchPipeVelocity()
         Dim f = Shown(Of frmArchPipeV)()
         ' Full, D = 1.5 ft: R = 0.299*1.5; V = 1.486/0.013 * R^(2/3) * 0.1 = 6.698 fps

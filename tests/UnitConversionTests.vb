@@ -58,6 +58,16 @@ Public Class UnitConversionTests
     End Sub
 
     <Fact>
+    Public Sub TemperatureKelvinAndAUnitPickedAfterTheValue()
+        Dim f As frmTemperature = Shown(Of frmTemperature)()
+        Shows(273.15, f, "Celsius", "Kelvin", "0")
+        Shows(273.15, f, "Fahrenheit", "Kelvin", "32")
+        Shows(-459.67, f, "Kelvin", "Fahrenheit", "0")
+        f.lstConvertto.SelectedItem = "Celsius"
+        Assert.Equal({"Celsius", "-273.15"}, {f.lblOutputunit.Text, f.lblOutput.Text})
+    End Sub
+
+    <Fact>
     Public Sub TorqueNewtonMetersToPoundForceFeet()
         ' 100 / (0.45359237 × 9.80665 × 0.3048) = 73.75621.
         Shows(73.75621, Shown(Of frmTorque)(), "Newton Meters", "Pound-force Feet", "100")
