@@ -76,9 +76,9 @@ Public Class frmChannelQTrapezoid
                 dblInputw = dblInputw * 3.28083989
                 dblInputd = dblInputd * 3.280839895
             End If
-            ' When both side slopes are zero or negative nothing is computed, and the outputs keep
-            ' their previous values.
-            If dblInputs1 > 0 Or dblInputs2 > 0 Then
+            ' When both side slopes are negative nothing is computed, and the outputs keep their
+            ' previous values. When both are zero, the channel is computed as a rectangle.
+            If dblInputs1 >= 0 Or dblInputs2 >= 0 Then
 
                 ' A slope is rise over run, so the horizontal reach of each side is depth divided
                 ' by slope; d = 2 and s1 = 0.5 give w1 = 4. A zero or negative slope counts as a
