@@ -15,12 +15,12 @@ Public Class frmAngles
     ''' matches, no branch runs and lblOutput keeps its previous text.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
-        Dim xtst As String = txtInput.Text
+        Dim inputText As String = txtInput.Text
         Dim n As Double
         Dim isNumeric As Boolean
         ' TryParse follows the current culture, so the decimal separator depends on the user's
         ' regional settings. Empty text fails to parse.
-        isNumeric = Double.TryParse(xtst, n)
+        isNumeric = Double.TryParse(inputText, n)
         ' Unit captions are refreshed before the parse check, so they follow the lists even when
         ' the input is invalid.
         lblInputunit.Text = lstConvertFrm.Text

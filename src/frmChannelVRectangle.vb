@@ -89,8 +89,8 @@ Public Class frmChannelVRectangle
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
         'File - Save
-        Dim ports As DialogResult = dlgSave.ShowDialog
-        If ports = Windows.Forms.DialogResult.OK Then
+        Dim dlgResult As DialogResult = dlgSave.ShowDialog
+        If dlgResult = Windows.Forms.DialogResult.OK Then
             ' Save writes ten lines in a fixed order: title, unit word, w, d, S, n, A, Wp, R, V.
             ' Open reads them back in the same order.
             Dim save As IO.StreamWriter = New IO.StreamWriter(dlgSave.FileName, False)
@@ -117,8 +117,8 @@ Public Class frmChannelVRectangle
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
         'File - Open
-        Dim ports As DialogResult = dlgOpen.ShowDialog
-        If ports = Windows.Forms.DialogResult.OK Then
+        Dim dlgResult As DialogResult = dlgOpen.ShowDialog
+        If dlgResult = Windows.Forms.DialogResult.OK Then
             Dim open As IO.StreamReader = New IO.StreamReader(dlgOpen.FileName)
 
             txtbxTitle.Text = open.ReadLine

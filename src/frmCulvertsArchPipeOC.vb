@@ -147,13 +147,13 @@ Public Class frmCulvertsArchPipeOC
     End Sub
 
     Private Sub ReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReferenceToolStripMenuItem.Click
-        Dim antherForm As New frmReferences
-        antherForm.Show(Me)
+        Dim anotherForm As New frmReferences
+        anotherForm.Show(Me)
     End Sub
 
     Private Sub ConversionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConversionsToolStripMenuItem.Click
-        Dim antherForm As New frmUnitConversion
-        antherForm.Show(Me)
+        Dim anotherForm As New frmUnitConversion
+        anotherForm.Show(Me)
     End Sub
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click

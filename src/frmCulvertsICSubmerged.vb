@@ -136,12 +136,12 @@ Public Class frmCulvertsICSubmerged
         Dim intResult As Integer = dlgOpen.ShowDialog
 
         If intResult = System.Windows.Forms.DialogResult.OK Then
-            Dim strideOpen As New System.IO.StreamReader(dlgOpen.FileName)
+            Dim strdOpen As New System.IO.StreamReader(dlgOpen.FileName)
 
-            txtbxTitle.Text = strideOpen.ReadLine
+            txtbxTitle.Text = strdOpen.ReadLine
             ' Any line other than exactly "Metric", including a missing line, selects English
             ' units.
-            strMetric = strideOpen.ReadLine
+            strMetric = strdOpen.ReadLine
             If strMetric = "Metric" Then
                 cbxMetric.Checked = True
             Else
@@ -149,28 +149,28 @@ Public Class frmCulvertsICSubmerged
             End If
             ' Setting Text raises TextChanged, which re-parses each value, so Calculate works on
             ' an opened file without retyping.
-            txtbxA.Text = strideOpen.ReadLine
-            txtbxQ.Text = strideOpen.ReadLine
-            txtbxS.Text = strideOpen.ReadLine
-            txtbxD.Text = strideOpen.ReadLine
-            txtbxc.Text = strideOpen.ReadLine
-            txtbxY.Text = strideOpen.ReadLine
+            txtbxA.Text = strdOpen.ReadLine
+            txtbxQ.Text = strdOpen.ReadLine
+            txtbxS.Text = strdOpen.ReadLine
+            txtbxD.Text = strdOpen.ReadLine
+            txtbxc.Text = strdOpen.ReadLine
+            txtbxY.Text = strdOpen.ReadLine
             ' The saved result is restored as text and not recomputed.
-            lblOutputHW.Text = strideOpen.ReadLine
+            lblOutputHW.Text = strdOpen.ReadLine
 
-            strideOpen.Close()
+            strdOpen.Close()
 
         End If
     End Sub
 
     Private Sub ReferenceToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ReferenceToolStripMenuItem.Click
-        Dim From2 As New frmReferences
-        From2.Show(Me)
+        Dim objReferences As New frmReferences
+        objReferences.Show(Me)
     End Sub
 
     Private Sub ConversionsToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ConversionsToolStripMenuItem.Click
-        Dim From3 As New frmUnitConversion
-        From3.Show(Me)
+        Dim objUnitConversion As New frmUnitConversion
+        objUnitConversion.Show(Me)
     End Sub
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click

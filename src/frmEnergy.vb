@@ -28,14 +28,14 @@ Public Class frmEnergy
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim input As String = txtInput.Text
-        Dim output As Boolean
+        Dim isNumber As Boolean
         Dim a As Double
 
 
         ' Double.TryParse uses the current culture's decimal and group separators, so "1,5" and
         ' "1.5" parse differently depending on regional settings. On failure it returns False and
         ' leaves a at 0.
-        output = Double.TryParse(input, a)
+        isNumber = Double.TryParse(input, a)
 
         ' The unit labels are updated before the parse check, so they follow the lists even when
         ' the input is empty or not a number. ListBox.Text is the selected item's text, or an
@@ -45,7 +45,7 @@ Public Class frmEnergy
 
         ' An empty or unparsable input skips every block below. lblOutput then keeps whatever it
         ' last showed, and nothing clears it.
-        If output = True Then
+        If isNumber = True Then
             ' Matching compares ListBox.Text with these literals exactly, including case and
             ' hyphens. If an item is renamed in the designer lists, every block naming it stops
             ' matching and lblOutput is not updated for that unit. If either list has no

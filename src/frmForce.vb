@@ -19,14 +19,14 @@ Public Class frmForce
   ''' </summary>
   Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
     Dim inputstring As String
-    Dim intahead As Boolean
+    Dim isnumber As Boolean
     Dim inputvalue As Double
 
 
     inputstring = txtInput.Text
     ' TryParse uses the current culture, so the decimal and thousands separators follow regional
     ' settings. Empty or non-numeric text returns False and leaves inputvalue at 0.
-    intahead = Double.TryParse(inputstring, inputvalue)
+    isnumber = Double.TryParse(inputstring, inputvalue)
 
     ' The unit labels are set before the parse result is checked, so they follow the lists even
     ' when the value cannot be parsed.
@@ -34,7 +34,7 @@ Public Class frmForce
     lblOutputunit.Text = lstConvertto.Text
 
     ' On a failed parse lblOutput is not cleared, so it keeps the last converted value.
-    If intahead = True Then
+    If isnumber = True Then
       ' Each case compares the exact list text, so these strings must match the Items added in the
       ' designer character for character. If either list has no selection its Text is empty, no
       ' case matches, and lblOutput keeps its previous value. Each factor is the number of target

@@ -74,7 +74,7 @@ Public Class frmMHStraight
         'SAVE THE INPUT VARIABLE DATA TO A FILE
 
         Dim strSaveFileResult As DialogResult 'To catch the results of ShowDialog()
-        Dim streamMHToStraiteSave As System.IO.StreamWriter 'Create the save data stream class
+        Dim streamMHToStraightSave As System.IO.StreamWriter 'Create the save data stream class
 
         strSaveFileResult = dlgSave.ShowDialog 'Show SAVE dialogbox and return value when closed, OK or Cancel.
 
@@ -82,27 +82,27 @@ Public Class frmMHStraight
         If strSaveFileResult = Windows.Forms.DialogResult.OK Then 'If user pushed OK on the  box, then save...
 
             'SETUP THE STREAMWRITER CLASS. 
-            streamMHToStraiteSave = New System.IO.StreamWriter(dlgSave.FileName, False) 'Class requires filename and boolean for Append or not. True=Append.
+            streamMHToStraightSave = New System.IO.StreamWriter(dlgSave.FileName, False) 'Class requires filename and boolean for Append or not. True=Append.
 
             'BEGIN SAVING DATA TO A FILE
 
             'Save the Title to a file for later opening.
-            streamMHToStraiteSave.WriteLine(txtbxTitle.Text)
+            streamMHToStraightSave.WriteLine(txtbxTitle.Text)
 
             'Save the measurement system and add it to the file for later opening.
             If cbxMetric.Checked = True Then
-                streamMHToStraiteSave.WriteLine("Metric")
+                streamMHToStraightSave.WriteLine("Metric")
             Else
-                streamMHToStraiteSave.WriteLine("English")
+                streamMHToStraightSave.WriteLine("English")
             End If
 
             'Save the input data to a file for later opening.
-            streamMHToStraiteSave.WriteLine(txtbxV1.Text)
+            streamMHToStraightSave.WriteLine(txtbxV1.Text)
 
             'Save the output data to a file for later opening.
-            streamMHToStraiteSave.WriteLine(lblOutput.Text)
+            streamMHToStraightSave.WriteLine(lblOutput.Text)
 
-            streamMHToStraiteSave.Close() 'CLOSE THE STREAMWRITER
+            streamMHToStraightSave.Close() 'CLOSE THE STREAMWRITER
 
         End If
 

@@ -24,13 +24,13 @@ Public Class frmTorque
         Dim txt As String
         Dim result As Boolean
         ' Holds the parsed input, then is overwritten in place with the converted value.
-        Dim outputtxt As Double
+        Dim torque As Double
         'check to see if user input is numberic
         txt = txtInput.Text
         ' TryParse uses the current culture, so the decimal and thousands separators follow the
-        ' user's regional settings. Empty or non-numeric text returns False and sets outputtxt to
+        ' user's regional settings. Empty or non-numeric text returns False and sets torque to
         ' 0.
-        result = Double.TryParse(txt, outputtxt)
+        result = Double.TryParse(txt, torque)
 
 
         '' this inserts the output units into the output unit label 
@@ -48,9 +48,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt
+                torque = torque
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -63,9 +63,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.00001
+                torque = torque * 0.00001
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -74,9 +74,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.0980665
+                torque = torque * 0.0980665
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -86,9 +86,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.0000980665
+                torque = torque * 0.0000980665
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -97,9 +97,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.000072330138316
+                torque = torque * 0.000072330138316
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -108,9 +108,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Gram-force Centimeters") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.00086796165982
+                torque = torque * 0.00086796165982
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -120,9 +120,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 100000
+                torque = torque * 100000
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -133,9 +133,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1
+                torque = torque * 1
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -144,9 +144,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 9806.65
+                torque = torque * 9806.65
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -156,9 +156,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 9.80665
+                torque = torque * 9.80665
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -169,9 +169,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 7.233013831
+                torque = torque * 7.233013831
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -180,9 +180,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Kilogram-force Meters") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 86.796165982
+                torque = torque * 86.796165982
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -192,9 +192,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 10.19716213
+                torque = torque * 10.19716213
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -204,9 +204,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.0001019716213
+                torque = torque * 0.0001019716213
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -215,9 +215,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1
+                torque = torque * 1
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -227,9 +227,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.001
+                torque = torque * 0.001
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -238,9 +238,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.00073756214728
+                torque = torque * 0.00073756214728
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -249,9 +249,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Millinewton Meters") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.0088507457676
+                torque = torque * 0.0088507457676
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -262,9 +262,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 10197.16213
+                torque = torque * 10197.16213
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -274,9 +274,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.1019716213
+                torque = torque * 0.1019716213
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -285,9 +285,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1000
+                torque = torque * 1000
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -296,9 +296,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1
+                torque = torque * 1
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -309,9 +309,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.73756214728
+                torque = torque * 0.73756214728
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -320,9 +320,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Newton Meters") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 8.8507457676
+                torque = torque * 8.8507457676
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -333,9 +333,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 13825.495475
+                torque = torque * 13825.495475
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -345,9 +345,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.13825495475
+                torque = torque * 0.13825495475
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -356,9 +356,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1355.817952
+                torque = torque * 1355.817952
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -367,9 +367,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1.355817952
+                torque = torque * 1.355817952
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -378,9 +378,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1
+                torque = torque * 1
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -390,9 +390,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Feet") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 12
+                torque = torque * 12
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -403,9 +403,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Gram-force Centimeters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1152.1246229
+                torque = torque * 1152.1246229
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -415,9 +415,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Kilogram-force Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.011521246229
+                torque = torque * 0.011521246229
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -426,9 +426,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Millinewton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 112.98482933
+                torque = torque * 112.98482933
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -438,9 +438,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Newton Meters")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.11298482933
+                torque = torque * 0.11298482933
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -449,9 +449,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Pound-force Feet")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 0.083333333331
+                torque = torque * 0.083333333331
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If
@@ -460,9 +460,9 @@ Public Class frmTorque
             If ((lstConvertFrm.Text = "Pound-force Inches") And (lstConvertto.Text = "Pound-force Inches")) Then
 
                 ' this converts the input value to the output value
-                outputtxt = outputtxt * 1
+                torque = torque * 1
                 ' this inserts the output value into the output value label
-                lblOutput.Text = outputtxt.ToString
+                lblOutput.Text = torque.ToString
 
 
             End If

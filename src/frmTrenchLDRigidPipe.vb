@@ -59,44 +59,44 @@ Public Class frmTrenchLDRigidPipe
     End Sub
 
     Private Sub ToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem1.Click
-        Dim str As IO.StreamReader
+        Dim sr As IO.StreamReader
 
         If dlgOpen.ShowDialog = Windows.Forms.DialogResult.OK Then
             ' Line order must match the Save handler: title, unit word, Ct, w, Bt, output. Setting
             ' each Text fires TextChanged, which refreshes the parse flags.
-            str = New IO.StreamReader(dlgOpen.FileName)
-            txtbxTitle.Text = str.ReadLine
-            strMetric = str.ReadLine
+            sr = New IO.StreamReader(dlgOpen.FileName)
+            txtbxTitle.Text = sr.ReadLine
+            strMetric = sr.ReadLine
             If strMetric = "Metric" Then
                 cbxMetric.Checked = True
             Else
                 cbxMetric.Checked = False
             End If
-            txtbxCt.Text = str.ReadLine
-            txtbxw.Text = str.ReadLine
-            txtbxBt.Text = str.ReadLine
+            txtbxCt.Text = sr.ReadLine
+            txtbxw.Text = sr.ReadLine
+            txtbxBt.Text = sr.ReadLine
             ' The saved output is shown as it was stored, not recalculated.
-            lblOutput.Text = str.ReadLine
-            str.Close()
+            lblOutput.Text = sr.ReadLine
+            sr.Close()
         End If
     End Sub
 
     Private Sub ToolStripMenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripMenuItem3.Click
-        Dim str As IO.StreamWriter
+        Dim sw As IO.StreamWriter
 
         If dlgSave.ShowDialog = Windows.Forms.DialogResult.OK Then
-            str = New IO.StreamWriter(dlgSave.FileName, False)
-            str.WriteLine(txtbxTitle.Text)
+            sw = New IO.StreamWriter(dlgSave.FileName, False)
+            sw.WriteLine(txtbxTitle.Text)
             If cbxMetric.Checked = True Then
-                str.WriteLine("Metric")
+                sw.WriteLine("Metric")
             Else
-                str.WriteLine("English")
+                sw.WriteLine("English")
             End If
-            str.WriteLine(txtbxCt.Text)
-            str.WriteLine(txtbxw.Text)
-            str.WriteLine(txtbxBt.Text)
-            str.WriteLine(lblOutput.Text)
-            str.Close()
+            sw.WriteLine(txtbxCt.Text)
+            sw.WriteLine(txtbxw.Text)
+            sw.WriteLine(txtbxBt.Text)
+            sw.WriteLine(lblOutput.Text)
+            sw.Close()
         End If
     End Sub
 

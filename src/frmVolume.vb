@@ -26,13 +26,13 @@ Public Class frmVolume
     ''' reflects the units chosen.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
-        Dim aa As String = txtInput.Text
+        Dim inputText As String = txtInput.Text
         Dim a As Double
-        Dim isTrue As Boolean
+        Dim isNumber As Boolean
         ' Parses with the current culture and accepts a sign, an exponent and group separators, so
         ' where the comma groups digits "1,000" reads as 1000. On failure, including an empty box,
-        ' a is 0 and isTrue is False.
-        isTrue = Double.TryParse(aa, a)
+        ' a is 0 and isNumber is False.
+        isNumber = Double.TryParse(inputText, a)
 
         ' The unit labels are set before the parse check, so they follow the lists even when the
         ' input is not a number. In that case lblOutput keeps its earlier text.
@@ -42,7 +42,7 @@ Public Class frmVolume
         ' At most one branch below can match, because both list texts stay fixed during this call.
         ' Each branch overwrites a, so a duplicated pair would multiply the value twice. If either
         ' list has no selection, no branch matches and lblOutput keeps its earlier text.
-        If isTrue Then
+        If isNumber Then
             'Convert cubic centimeter to
             If lstConvertFrm.Text = "Cubic Centimeters" And lstConvertto.Text = "Cubic Centimeters" Then
                 ' Identity pairs multiply by 1, so the output is the parsed number reformatted by
