@@ -177,12 +177,10 @@ Public Class frmArchPipeS
     End Sub
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click
-        Dim Calc As String = "C:\Windows\System32\Calc.exe"
-        System.Diagnostics.Process.Start(Calc)
+        System.Diagnostics.Process.Start("C:\Windows\System32\Calc.exe")
     End Sub
     Private Sub TablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablesToolStripMenuItem.Click
-        Dim Tables As String = "C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf"
-        System.Diagnostics.Process.Start(Tables)
+        System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
     End Sub
 #End Region
 #Region "Code to Clear the Form of All Inputs and Outputs"

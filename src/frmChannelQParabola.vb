@@ -166,13 +166,11 @@ Public Class frmChannelQParabola
     End Sub
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click
-        Dim Calc As String = "C:\Windows\System32\Calc.exe"
-        System.Diagnostics.Process.Start(Calc)
+        System.Diagnostics.Process.Start("C:\Windows\System32\Calc.exe")
     End Sub
 
     Private Sub TablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablesToolStripMenuItem.Click
-        Dim References As String = "C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf"
-        System.Diagnostics.Process.Start(References)
+        System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click

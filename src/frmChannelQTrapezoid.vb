@@ -202,18 +202,18 @@ Public Class frmChannelQTrapezoid
 
             ' Setting each box fires its TextChanged handler, so the parsed values are refreshed.
             ' The outputs are shown as saved, not recalculated.
-            txtbxs1.Text = CStr(strmin.ReadLine())
-            txtbxs2.Text = CStr(strmin.ReadLine())
-            txtbxw.Text = CStr(strmin.ReadLine())
-            txtbxd.Text = CStr(strmin.ReadLine())
-            txtbxS.Text = CStr(strmin.ReadLine())
-            txtbxn.Text = CStr(strmin.ReadLine())
+            txtbxs1.Text = strmin.ReadLine()
+            txtbxs2.Text = strmin.ReadLine()
+            txtbxw.Text = strmin.ReadLine()
+            txtbxd.Text = strmin.ReadLine()
+            txtbxS.Text = strmin.ReadLine()
+            txtbxn.Text = strmin.ReadLine()
 
-            lblOutputTW.Text = CStr(strmin.ReadLine())
-            lblOutputA.Text = CStr(strmin.ReadLine())
-            lblOutputWp.Text = CStr(strmin.ReadLine())
-            lblOutputR.Text = CStr(strmin.ReadLine())
-            lblOutput.Text = CStr(strmin.ReadLine())
+            lblOutputTW.Text = strmin.ReadLine()
+            lblOutputA.Text = strmin.ReadLine()
+            lblOutputWp.Text = strmin.ReadLine()
+            lblOutputR.Text = strmin.ReadLine()
+            lblOutput.Text = strmin.ReadLine()
 
             strmin.Close()
         End If

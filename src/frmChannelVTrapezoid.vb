@@ -251,8 +251,7 @@ Public Class frmChannelVTrapezoid
     End Sub
 
     Private Sub TablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablesToolStripMenuItem.Click
-        Dim myTables As Process
-        myTables = Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
+        Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
 
     End Sub
 

@@ -188,13 +188,13 @@ Public Class frmChannelVVditch
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click
         'Open Window's Calculator
-        Dim p As Process = Process.Start("C:\Windows\System32\Calc.exe")
+        Process.Start("C:\Windows\System32\Calc.exe")
 
     End Sub
 
     Private Sub TablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablesToolStripMenuItem.Click
         'Open Design Coefficient Tables
-        Dim p As Process = Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
+        Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
     End Sub
 
     Private Sub btnClear_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClear.Click

@@ -168,12 +168,12 @@ Public Class frmStormWtrTCOFIzz
 
     Private Sub CalculatorToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CalculatorToolStripMenuItem.Click
         'open windows calculator
-        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Windows\System32\Calc.exe")
+        System.Diagnostics.Process.Start("C:\Windows\System32\Calc.exe")
     End Sub
 
     Private Sub TablesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TablesToolStripMenuItem.Click
         'open tables
-        Dim myProcess As System.Diagnostics.Process = System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
+        System.Diagnostics.Process.Start("C:\Program Files\ZalviTor\Hydraulics\References\Design Coefficient Tables.pdf")
 
     End Sub
 

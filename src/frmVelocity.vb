@@ -18,7 +18,6 @@ Public Class frmVelocity
         Dim numericstring As String
         Dim numericval As Double
         Dim validnumber As Boolean
-        Dim inputvalue As Double
         ' ~ Conversion factor to convert from i/p units.
         Dim factorconvF As Double
         Dim factorconvT As Double
@@ -43,7 +42,6 @@ Public Class frmVelocity
             ' pair appears exactly once. A repeated pair would convert the already converted value
             ' a second time.
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 ' The result is the input × factorconvF × factorconvT. For example, 10 ft/s to m/s
@@ -55,7 +53,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1.09728
                 numericval = numericval * factorconvF * factorconvT
@@ -63,7 +60,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.5924838
                 numericval = numericval * factorconvF * factorconvT
@@ -71,7 +67,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.000919568
                 numericval = numericval * factorconvF * factorconvT
@@ -79,7 +74,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.3048
                 numericval = numericval * factorconvF * factorconvT
@@ -87,7 +81,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Feet per Second" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.6818182
                 numericval = numericval * factorconvF * factorconvT
@@ -95,7 +88,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 ' This is the only pair whose factor is held in factorconvF rather than
                 ' factorconvT. The product is the same either way, so the choice of slot has no
                 ' effect on the result.
@@ -106,7 +98,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 numericval = numericval * factorconvF * factorconvT
@@ -114,7 +105,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.5399568
                 numericval = numericval * factorconvF * factorconvT
@@ -122,7 +112,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.0008380431
                 numericval = numericval * factorconvF * factorconvT
@@ -130,7 +119,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.2777778
                 numericval = numericval * factorconvF * factorconvT
@@ -138,7 +126,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Kilometers per Hour" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.6213712
                 numericval = numericval * factorconvF * factorconvT
@@ -146,7 +133,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1.68781
                 numericval = numericval * factorconvF * factorconvT
@@ -154,7 +140,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 ' The knot is defined as exactly 1.852 km/h, so this pair round-trips only within
                 ' the rounding of its reverse factor, 0.5399568.
@@ -164,7 +149,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 numericval = numericval * factorconvF * factorconvT
@@ -172,7 +156,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.001552056
                 numericval = numericval * factorconvF * factorconvT
@@ -180,7 +163,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.5144444
                 numericval = numericval * factorconvF * factorconvT
@@ -188,7 +170,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Knots" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1.150779
                 numericval = numericval * factorconvF * factorconvT
@@ -196,7 +177,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1087.467
                 numericval = numericval * factorconvF * factorconvT
@@ -204,7 +184,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1193.256
                 numericval = numericval * factorconvF * factorconvT
@@ -212,7 +191,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 644.3067
                 numericval = numericval * factorconvF * factorconvT
@@ -220,7 +198,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 numericval = numericval * factorconvF * factorconvT
@@ -228,7 +205,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 ' Every Mach factor assumes one fixed speed of 331.46 m/s, with no dependence on
                 ' temperature or altitude. The others follow from it: 331.46 / 0.3048 ≈ 1087.467
@@ -239,7 +215,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Mach" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 741.4549
                 numericval = numericval * factorconvF * factorconvT
@@ -247,7 +222,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 3.28084
                 numericval = numericval * factorconvF * factorconvT
@@ -255,7 +229,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 3.6
                 numericval = numericval * factorconvF * factorconvT
@@ -263,7 +236,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1.943844
                 numericval = numericval * factorconvF * factorconvT
@@ -271,7 +243,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.003016955
                 numericval = numericval * factorconvF * factorconvT
@@ -279,7 +250,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 numericval = numericval * factorconvF * factorconvT
@@ -287,7 +257,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Meters per Second" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 2.236936
                 numericval = numericval * factorconvF * factorconvT
@@ -295,7 +264,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Feet per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1.466667
                 numericval = numericval * factorconvF * factorconvT
@@ -303,7 +271,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Kilometers per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 ' The mile is defined as 1.609344 km, so this factor and 0.44704 m/s per mph are
                 ' exact. The other factors for this unit are rounded.
@@ -313,7 +280,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Knots" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.8689762
                 numericval = numericval * factorconvF * factorconvT
@@ -321,7 +287,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Mach" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.0013487
                 numericval = numericval * factorconvF * factorconvT
@@ -329,7 +294,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Meters per Second" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 0.44704
                 numericval = numericval * factorconvF * factorconvT
@@ -337,7 +301,6 @@ Public Class frmVelocity
             End If
             ' ~~~~~~~
             If lstConvertFrm.Text = "Miles per Hour" And lstConvertto.Text = "Miles per Hour" Then
-                inputvalue = numericval
                 factorconvF = 1
                 factorconvT = 1
                 numericval = numericval * factorconvF * factorconvT
