@@ -20,7 +20,8 @@ Public Class frmAcceleration
     End Sub
 
     ''' <summary>
-    ''' Runs on every edit of txtInput and every change of unit, and writes the converted value to lblOutput.
+    ''' Runs on every edit of txtInput and every change of unit, and writes the converted value to
+    ''' lblOutput.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim strIn As String

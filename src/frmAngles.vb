@@ -11,8 +11,8 @@ Public Class frmAngles
     End Sub
 
     ''' <summary>
-    ''' Recomputes on every edit of the input box and every change of unit. When the text does not parse, or no list pair
-    ''' matches, no branch runs and lblOutput keeps its previous text.
+    ''' Recomputes on every edit of the input box and every change of unit. When the text does not
+    ''' parse, or no list pair matches, no branch runs and lblOutput keeps its previous text.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim inputText As String = txtInput.Text

@@ -83,8 +83,8 @@ Public Class frmCulvertsICSubmerged
 
             ' Evaluated in feet, square feet and cfs with c and Y applied unchanged, so metric
             ' inputs are converted first and the result back. The exponent binds before
-            ' multiplication, so only the discharge term is squared. Example: D=4, A=16, Q=100, c=0.04, Y=0.7,
-            ' S=0.01 gives 1.5625 + 2.8 - 0.02 = 4.3425.
+            ' multiplication, so only the discharge term is squared. Example: D=4, A=16, Q=100,
+            ' c=0.04, Y=0.7, S=0.01 gives 1.5625 + 2.8 - 0.02 = 4.3425.
             dblOutputHW = dblD * dblInputc * (dblQ / (dblA * (dblD ^ 0.5))) ^ 2 + dblD * dblInputY - dblD * 0.5 * dblInputS
 
             ' Converts the result back to metres.

@@ -20,8 +20,8 @@ Public Class frmPower
 
 
     ''' <summary>
-    ''' Recomputes the conversion on every keystroke in txtInput and every change of unit. This is the only place the output
-    ''' is written, so the form has no other conversion path.
+    ''' Recomputes the conversion on every keystroke in txtInput and every change of unit. This is the
+    ''' only place the output is written, so the form has no other conversion path.
     ''' </summary>
     Private Sub txtInput_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtInput.TextChanged
         Dim StrNumber As String = txtInput.Text
