@@ -166,6 +166,10 @@ Public Class GravityMinorLossesTests
         f.txtbxD1.Text = "1" : f.txtbxD2.Text = "1.25" : f.txtbxAngle.Text = "60"
         f.btnCalculate.PerformClick()
         Assert.Equal("0.348", f.lblOutput.Text)
+        ' No third pipe, entered as zero flow and zero area: (25/(32.2*1.227) - 9/(32.2*0.785)) / 1.006 + 0.25 = 0.525 ft
+        f.txtbxQ3.Text = "0" : f.txtbxA3.Text = "0"
+        f.btnCalculate.PerformClick()
+        Assert.Equal("0.525", f.lblOutput.Text)
         ' (0.14^2/(9.81456*0.11) - 0.08^2/(9.81456*0.07) - 0.05^2/(9.81456*0.03)*0.5) / 0.09 + 0.375 - 0.3 = 0.126 m
         f.cbxMetric.Checked = True
         f.txtbxQ1.Text = "0.08" : f.txtbxQ2.Text = "0.14" : f.txtbxQ3.Text = "0.05"
@@ -173,13 +177,6 @@ Public Class GravityMinorLossesTests
         f.txtbxD1.Text = "0.3" : f.txtbxD2.Text = "0.375"
         f.btnCalculate.PerformClick()
         Assert.Equal("0.126", f.lblOutput.Text)
-        ' No third pipe, entered as zero flow and zero area: (25/(32.2*1.227) - 9/(32.2*0.785)) / 1.006 + 0.25 = 0.525 ft
-        f.cbxMetric.Checked = False
-        f.txtbxQ1.Text = "3" : f.txtbxQ2.Text = "5" : f.txtbxQ3.Text = "0"
-        f.txtbxA1.Text = "0.785" : f.txtbxA2.Text = "1.227" : f.txtbxA3.Text = "0"
-        f.txtbxD1.Text = "1" : f.txtbxD2.Text = "1.25"
-        f.btnCalculate.PerformClick()
-        Assert.Equal("0.525", f.lblOutput.Text)
     End Sub
 
     <Fact>
