@@ -54,6 +54,10 @@ Public Class CulvertTests
         f.txtbxHWmax.Text = "1.2" : f.txtbxDmax.Text = "0.45" : f.txtbxQ.Text = "1.7" : f.txtbxD.Text = "0.3"
         f.btnCalc.PerformClick()
         Assert.Equal({"0.975", "0.775", "11.00", "0.155"}, {f.lblOutputHal.Text, f.lblOutputAR.Text, f.lblOutputN.Text, f.lblOutputQN.Text})
+        ' N = 4*0.45*0.1/0.975^0.5/(3.1416*0.36) = 0.161 still needs one barrel, carrying all of Q
+        f.txtbxQ.Text = "0.1" : f.txtbxD.Text = "0.6"
+        f.btnCalc.PerformClick()
+        Assert.Equal({"1.00", "0.100"}, {f.lblOutputN.Text, f.lblOutputQN.Text})
     End Sub
 
     <Fact>

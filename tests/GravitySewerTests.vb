@@ -80,6 +80,17 @@ Public Class GravitySewerTests
         q.txtbxTitle.Text = "No fill" : q.txtbxD.Text = "18" : q.txtbxB.Text = "22" : q.txtbxS.Text = "0.01" : q.txtbxn.Text = "0.013"
         SaveThenOpen(q.ToolStripMenuItem3, q.btnClear, q.ToolStripMenuItem1)
         Assert.Equal({"No fill", "18", "22", "0.01", "0.013"}, {q.txtbxTitle.Text, q.txtbxD.Text, q.txtbxB.Text, q.txtbxS.Text, q.txtbxn.Text})
+        ' After a full-pipe result, Clear and a new D with no fill give no flow from the old R and A
+        Dim r = Shown(Of frmRndPipeQ)()
+        r.rbtnFull.Checked = True
+        r.txtbxD.Text = "12" : r.txtbxS.Text = "0.01" : r.txtbxn.Text = "0.013"
+        r.btnCalculate.PerformClick()
+        r.btnClear.PerformClick()
+        r.txtbxTitle.Text = "No fill" : r.txtbxD.Text = "24" : r.txtbxS.Text = "0.01" : r.txtbxn.Text = "0.013"
+        r.btnCalculate.PerformClick()
+        Assert.Equal({"", ""}, {r.lblOutputCFS.Text, r.lblOutputGPM.Text})
+        SaveThenOpen(r.ToolStripMenuItem3, r.btnClear, r.ToolStripMenuItem1)
+        Assert.Equal({"No fill", "24", "0.01", "0.013"}, {r.txtbxTitle.Text, r.txtbxD.Text, r.txtbxS.Text, r.txtbxn.Text})
     End Sub
 
     <Fact>
